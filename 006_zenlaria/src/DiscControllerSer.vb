@@ -1,0 +1,44 @@
+Imports System.IO
+Imports System.Runtime.Serialization.Formatters.Binary
+
+Public Class DiscControllerSer : Inherits DiscController
+
+
+    Public Overrides Sub openInfo(ByVal fileName As String)
+
+        Dim str As Stream = File.Open(fileName, FileMode.Open)
+        Dim formatter As Object = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+
+
+        Dim oSitInfo As SituationAndFilmInfo = formatter.Deserialize(str)
+        SituationsAndInfoManager.getInstance.setInfo(oSitInfo)
+
+
+        str.Close()
+        oSitInfo.sort()
+        'setup stuff
+        Dim newSit As Situation = SituationsAndInfoManager.getInstance.getInfo().setPointer()
+
+
+        SituationManager.getInstance.setSituation(newSit)
+
+    End Sub
+
+    Public Overrides Sub saveInfo()
+
+        Dim myInfo As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        Dim str As Stream = File.Open(myInfo.getFileName, FileMode.Create)
+        Dim formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+
+        formatter.Serialize(str, myInfo)
+        str.Close()
+
+        Dim f As String = myInfo.getFileName.Substring(0, myInfo.getFileName.Length - 3) & "txt"
+       
+        If Not File.Exists(f) Then
+            File.Copy(GlobalData.textFile.Substring(0, GlobalData.textFile.Length - 4) & "Q.txt", f)
+        End If
+
+    End Sub
+
+End Class
