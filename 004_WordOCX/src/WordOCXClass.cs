@@ -829,6 +829,6 @@ namespace Word_OCX {
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [DispIdAttribute(1610809508)]
-        public virtual extern short SortTwoDArray([In] [Out] [MarshalAs(UnmanagedType.Struct)] ref object arrArray, [In] [Out] params object[] SortOrder);
+        public virtual extern short SortTwoDArray([In] [Out] [MarshalAs(UnmanagedType.Struct)] ref object arrArray, [In] [Out] ref object[] SortOrder);
     }
 }

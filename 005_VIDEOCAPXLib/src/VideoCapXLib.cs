@@ -17,17 +17,6 @@ namespace VIDEOCAPXLib{
 	}
 
 	/// <summary>
-	/// VideoCapX Control .
-	/// </summary>
-	[ComImport]
-	[CoClass(typeof(VideoCapXClass))]
-	[Guid("7AEBD266-4AF9-11D3-BD8F-DAAFCB8D9378")]
-	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
-	public interface _DVideoCapX
-	{
-	}
-    
-	/// <summary>
 	/// VideoCapX Event interface .
 	/// </summary>
 	[Guid("B6AA1C8D-4B3E-11D3-BD8F-DAAFCB8D9378")]

@@ -17,7 +17,7 @@ Partial Public Class ExcelController
     ''' movieinfos(i) and situationlists(i) belong to fileNames(i), which is used again when looking
     ''' for the complaint text file.
     ''' </summary>
-    Public Sub print(ByVal fileNames() As String) Implements PrintController.print
+    Public Sub print(Optional ByVal fileNames As Object = Nothing) Implements PrintController.print
         Dim i As Integer
         Dim movieinfos As New ArrayList
         Dim situationlists As New ArrayList

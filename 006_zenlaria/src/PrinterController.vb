@@ -104,7 +104,7 @@ Public Class PrinterController
     ''' Collects the film's situations and then prints (print = True, after the printer dialog) or
     ''' opens the preview. Sorting first fixes the order shared by sitArray, physSits and psySits.
     ''' </summary>
-    Public Sub print(ByVal print As Boolean)
+    Public Sub print(Optional ByVal print As Object = Nothing) Implements PrintController.print
 
         SituationsAndInfoManager.getInstance.getInfo().sort()
 

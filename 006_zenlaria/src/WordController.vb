@@ -55,7 +55,7 @@ Partial Public Class WordController
 
     End Sub
 #End Region
-    Public Sub print() Implements PrintController.print
+    Public Sub print(Optional ByVal unused As Object = Nothing) Implements PrintController.print
         ' qec is tested before afs, so if both flags are set only printQEC runs; printNormal runs
         ' only when neither flag is set.
         If GlobalData.qec Then
