@@ -3,7 +3,8 @@
 // A plain WinForms control with only the members the program calls. Film files are real:
 // ffprobe gives the length and ffmpeg the frame at the player's position, which runs on a
 // clock while the player is started. The camera has no device: its frames are blank and its
-// timecode is a clock since it was connected, as hex digits hhmmssff.
+// timecode is a clock since it was connected, as hex digits hhmmssff. A capture is written
+// to seq.avi with ffmpeg.
 using System;
 using System.Diagnostics;
 using System.Drawing;
@@ -63,6 +64,15 @@ namespace AxVIDEOCAPXLib
         {
             VCRMode = mode;
             return 1;
+        }
+
+        /// <summary>Records to seq.avi at once: 2.4 s of the film from the player's position, or a blank clip from the camera.</summary>
+        public bool StartCapture()
+        {
+            string input = file == null ? "-f lavfi -i color=black:s=" + format.Width + "x" + format.Height
+                : "-ss " + (PlayerGetPos() / 1000.0).ToString(CultureInfo.InvariantCulture) + " -i \"" + file + "\"";
+            Run("ffmpeg", "-y -v error " + input + " -t 2.4 -an seq.avi");
+            return File.Exists("seq.avi");
         }
 
         public bool StopCapture()

@@ -185,7 +185,8 @@ Public MustInherit Class DiscController
 
     Public Function getFilmSeq() As String
         Dim str As Stream = File.OpenRead("seq.avi")
-        Dim sr As New StreamReader(str, System.Text.Encoding.Default)
+        ' Latin-1 keeps one char a byte, so the film bytes come back whole when written out.
+        Dim sr As New StreamReader(str, System.Text.Encoding.GetEncoding(28591))
 
         Dim s As String = sr.ReadToEnd
         str.Close()

@@ -1619,6 +1619,9 @@ Public Class GartedorForm
 	End Sub
 
 	Private Sub record()
+		videoCap.StartCapture()
+		videoCap.StopCapture()
+		SituationManager.getInstance().getSituation().setFilmSeq(DiscManager.getInstance().getDiscController().getFilmSeq())
 	End Sub
 
 	''' <summary>
