@@ -185,7 +185,7 @@ Public MustInherit Class DiscController
 
     Public Function getFilmSeq() As String
         Dim str As Stream = File.OpenRead("seq.avi")
-        Dim sr As New StreamReader(str, System.Text.Encoding.Default)
+        Dim sr As New StreamReader(str, System.Text.Encoding.GetEncoding(1252))
 
         Dim s As String = sr.ReadToEnd
         str.Close()

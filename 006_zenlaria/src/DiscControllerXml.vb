@@ -382,8 +382,8 @@ Public Class DiscControllerXml
     End Function
 
     ''' <summary>
-    ''' The image bytes travel as text decoded with the system default code page. Writing them back
-    ''' with the same encoding relies on the same code page on both machines.
+    ''' The image bytes travel as text decoded with code page 1252, the .vid format's code page,
+    ''' whatever the machine's default is; writing them back with it gives the same bytes.
     ''' </summary>
     Private Function readImage(ByVal s As String) As Image
 
@@ -394,7 +394,7 @@ Public Class DiscControllerXml
         End If
         Dim fs As New FileStream(GlobalData.tempImage, FileMode.CreateNew, FileAccess.Write, FileShare.None)
 
-        Dim tw As New StreamWriter(fs, System.Text.Encoding.Default)
+        Dim tw As New StreamWriter(fs, System.Text.Encoding.GetEncoding(1252))
         tw.WriteLine(s)
         tw.Flush()
         tw.Close()
@@ -712,9 +712,9 @@ Public Class DiscControllerXml
 
         Dim fs As Stream
         fs = File.OpenRead(GlobalData.tempImage)
-        ' Decoding with the default code page must match the encoding readImage uses to turn the
+        ' Decoding with code page 1252 must match the encoding readImage uses to turn the
         ' text back into bytes.
-        Dim sr As New StreamReader(fs, System.Text.Encoding.Default)
+        Dim sr As New StreamReader(fs, System.Text.Encoding.GetEncoding(1252))
         getImage = sr.ReadToEnd
         fs.Close()
         sr.Close()

@@ -436,9 +436,9 @@ Public Class OpenPanel
                 System.IO.File.Delete("temp.avi")
             End If
             Dim fs As New System.IO.FileStream("temp.avi", IO.FileMode.CreateNew, IO.FileAccess.Write, IO.FileShare.None)
-            ' Encoding.Default is the system's ANSI code page. WriteLine also appends a line break
-            ' after the stored sequence text.
-            Dim sw As New IO.StreamWriter(fs, System.Text.Encoding.Default)
+            ' Code page 1252 turns the stored sequence text back into its bytes, as getFilmSeq read
+            ' them. WriteLine also appends a line break after the stored sequence text.
+            Dim sw As New IO.StreamWriter(fs, System.Text.Encoding.GetEncoding(1252))
             sw.WriteLine(file)
             sw.Flush()
             sw.Close()

@@ -181,7 +181,7 @@ Partial Public MustInherit Class SituationPanel
        ' For a new or two-viewpoint situation, the current situation is replaced by the one
        ' from setPointer, and the edits in tempSit are not stored.
        If isNew Or both Then
-           Dim situations As SituationsAndInfo = SituationsAndInfoManager.getInstance().getInfo()
+           Dim situations As SituationAndFilmInfo = SituationsAndInfoManager.getInstance().getInfo()
            Dim newSit As Situation = situations.setPointer()
            SituationManager.getInstance.setSituation(newSit)
        End If

@@ -33,6 +33,7 @@ Public Class Text_
         help = "Hjälp"
         about = "Om GARTEDOR"
         userManual = "Användarmanual"
+        obrolia = "Vår webbplats"
 
         physicallyDemandingSituation = "Fysiskt påfrestande situation"
         workMoment = "Arbetsmoment"
@@ -397,6 +398,7 @@ Public Class Text_
         help = "Help"
         about = "About GARTEDOR"
         userManual = "User manual"
+        obrolia = "Our website"
 
         physicallyDemandingSituation = "Physically demanding situation"
         workMoment = "Work situation"
@@ -726,6 +728,7 @@ Public Class Text_
         help = "Aide"
         about = "A propos de GARTEDOR"
         userManual = "Manuel D'Utilisateur"
+        obrolia = "Notre site web"
 
         physicallyDemandingSituation = "Situation Physiquement exigeante"
         workMoment = "Phase de travail"
@@ -889,6 +892,7 @@ Public Class Text_
         help = "Hjælp"
         about = "Om GARTEDOR"
         userManual = "Brugermanual"
+        obrolia = "Vores websted"
 
         physicallyDemandingSituation = "Fysisk belastende situation"
         workMoment = "Arbejdsmoment"
@@ -1054,6 +1058,7 @@ Public Class Text_
         help = "Ohje"
         about = "VIDARista"
         userManual = "Käyttöohje"
+        obrolia = "Verkkosivustomme"
 
 
         physicallyDemandingSituation = "Ruumiillinen rasitus"
@@ -1216,6 +1221,8 @@ Public Class Text_
     Public Shared help As String
     Public Shared about As String
     Public Shared userManual As String
+    Public Shared obrolia As String
+    Public Shared dashes As String = "-----"
     Public Shared physicallyDemandingSituation As String
     Public Shared workMoment As String
     Public Shared HowOftenDoesThisSituationOccur As String
