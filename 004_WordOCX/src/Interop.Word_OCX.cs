@@ -84,6 +84,10 @@ namespace Word_OCX {
         
         wdoAnimationNone = 0,
         
+        wdAnimationNone = wdoAnimationNone,
+        
+        AnimationNone = wdoAnimationNone,
+        
         wdoAnimationShimmer = 6,
         
         wdoAnimationSparkleText = 3,
@@ -260,6 +264,12 @@ namespace Word_OCX {
         
         wdoColorBlack = 0,
         
+        wdBlack = wdoColorBlack,
+        
+        wdColorBlack = wdoColorBlack,
+        
+        ColorBlack = wdoColorBlack,
+        
         wdoColorBlue = 16711680,
         
         wdoColorBlueGray = 10053222,
@@ -403,6 +413,12 @@ namespace Word_OCX {
         
         wdoEndofDoc = 0,
         
+        wdInsertionPointBoldItalic = wdoEndofDoc,
+        
+        wdEnd = wdoEndofDoc,
+        
+        InsertionPointTypeAt = wdoEndofDoc,
+        
         wdoPage = 1,
         
         wdoCurLine = 2,
@@ -457,7 +473,11 @@ namespace Word_OCX {
         
         wdoAlignParagraphLeft = 0,
         
+        wdAlignParagraphLeft = wdoAlignParagraphLeft,
+        
         wdoAlignParagraphCenter = 1,
+        
+        paragraphAlignCenter = wdoAlignParagraphCenter,
         
         wdoAlignParagraphRight = 2,
     }
