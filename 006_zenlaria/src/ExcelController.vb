@@ -10,6 +10,7 @@ Partial Public Class ExcelController
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        OcxStandIns.AxContainer.Activate(ExcelOCX)
     End Sub
 
     ''' <summary>

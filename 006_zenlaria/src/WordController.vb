@@ -9,6 +9,7 @@ Partial Public Class WordController
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        OcxStandIns.AxContainer.Activate(WordOCX)
 
     End Sub
     'Form overrides dispose to clean up the component list.
