@@ -30,7 +30,8 @@ Partial Public MustInherit Class SituationPanel
 
        Me.Controls.Add(pictureBox)
        workMomentComboBox.Text = CStr(SituationManager.getInstance().getSituation().getName())
-       commentTextBox.Lines() = SituationManager.getInstance().getSituation().getComment()
+       ' Mono's Lines setter does not take Nothing, which a situation without comment holds.
+       commentTextBox.Lines() = If(SituationManager.getInstance().getSituation().getComment(), New String() {})
 
        ' Adds the stored frequency values to the choices when they are missing, so the list
        ' shows the current value.

@@ -1,0 +1,108 @@
+Public Class SituationTests
+
+    ' A seq.avi of every byte value, read by getFilmSeq as record() does.
+    Private Function filmSeqOfAllBytes() As String
+        Dim bytes(255) As Byte
+        For i As Integer = 0 To 255
+            bytes(i) = CByte(i)
+        Next
+        File.WriteAllBytes("seq.avi", bytes)
+        Return DiscManager.getInstance.getDiscController.getFilmSeq()
+    End Function
+
+    <Fact>
+    Public Sub SavedAnalysisOpensWithWhatWasSaved()
+        Text_.english()
+        SituationsAndInfoManager.getInstance.resetInfo()
+        Dim info As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        info.setMovieinfo("Anna", "Store", New Date(2024, 3, 5), "41", "Picking", "short")
+        Dim phys As New PhysicalSituation
+        phys.setName("Lift")
+        phys.setPosition("00:01:02")
+        phys.setFrequency(New Frequency("3", "week"))
+        phys.setComment(New String() {"one", "two"})
+        Dim img As New Bitmap(8, 6)
+        img.SetPixel(2, 3, Color.Red)
+        phys.setImage(img)
+        phys.addBodypart(New Bodypart(Bodypart.NECK, 10))
+        phys.setFilmSeq(filmSeqOfAllBytes())
+        info.addSit(phys)
+        Dim psy As New PsychologicalSituation
+        psy.setName("Call")
+        psy.setPosition("00:02:00")
+        psy.setImage(New Bitmap(8, 6))
+        psy.setAnswer(2)
+        psy.setAnswer(5)
+        info.addSit(psy)
+        info.setFileName(Path.GetFullPath("saved.vid"))
+        DiscManager.getInstance.getDiscController.saveInfo()
+
+        SituationsAndInfoManager.getInstance.resetInfo()
+        DiscManager.getInstance.getDiscController.openInfo("saved.vid")
+
+        info = SituationsAndInfoManager.getInstance.getInfo
+        Assert.Equal("Anna", info.getMovieInfo.getPerson)
+        Assert.Equal(New Date(2024, 3, 5), info.getMovieInfo.getDate)
+        Dim p As PhysicalSituation = info.getSits(0)
+        Assert.Equal("Lift", p.getName)
+        Assert.Equal("3/week", p.getFrequency.asString)
+        Assert.Equal(New String() {"one", "two"}, p.getComment)
+        Assert.Equal(Bodypart.NECK, p.getBodypartAt(0))
+        Assert.Equal(10.0, p.getBodypartPainAt(0))
+        Assert.Equal(Color.Red.ToArgb, CType(p.getImage, Bitmap).GetPixel(2, 3).ToArgb)
+        Assert.Equal(File.ReadAllBytes("seq.avi"), System.Text.Encoding.GetEncoding(1252).GetBytes(p.getFilmSeq))
+        Dim q As PsychologicalSituation = info.getSits(1)
+        Assert.Equal(New Object() {2, 5}, q.getAnswers.ToArray)
+        Assert.False(q.hasFilmSeq)
+    End Sub
+
+    ' The panel shows the situation it edits, but writes to tempSit only what the user changes.
+    <Fact>
+    Public Sub SituationPanelWritesFrequencyOnlyWhenEdited()
+        Text_.english()
+        SituationsAndInfoManager.getInstance.resetInfo()
+        Dim sit As New PhysicalSituation
+        sit.setImage(New Bitmap(8, 6))
+        sit.setFrequency(New Frequency("3", Text_.week))
+        SituationManager.getInstance.setSituation(sit)
+        Dim panel As New PhysicalSituationPanel(False, Nothing, "", New Size(840, 612), sit, False, False, True)
+        Assert.Equal("3/week", sit.getFrequency.asString)
+
+        panel.Controls.Find("numberOfTimesComboBox", True)(0).Text = "5"
+        Assert.Equal("5/hour", sit.getFrequency.asString)
+    End Sub
+
+    <Fact>
+    Public Sub BodypartsPanelShowsTheRatedPartsOnly()
+        Text_.english()
+        Dim sit As New PhysicalSituation
+        sit.addBodypart(New Bodypart(Bodypart.LEFT_KNEE, 10))
+        Dim panel As New BodypartsPanel(Nothing, False, sit)
+        Dim knee As Label = panel.Controls.Find("leftKneeLabel", True)(0)
+        Assert.Equal("10", knee.Text)
+        Assert.Equal(32, knee.Width)
+        Assert.Equal("", panel.Controls.Find("neckLabel", True)(0).Text)
+    End Sub
+
+    ' Deleting moves to the following situation and renumbers those after it.
+    <Fact>
+    Public Sub DeletingASituationMovesToTheNextOne()
+        SituationsAndInfoManager.getInstance.resetInfo()
+        Dim info As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        For Each name As String In New String() {"a", "b", "c"}
+            SituationManager.getInstance.makeSituation(True)
+            SituationManager.getInstance.getSituation.setName(name)
+            SituationManager.getInstance.getSituation.setPosition("00:00:0" & info.getNumberOfSits)
+            SituationManager.getInstance.setSituation(SituationManager.getInstance.getSituation, True)
+        Next
+        SituationManager.getInstance.setSituation(info.firstSituation)
+        SituationManager.getInstance.nextSituation()
+
+        SituationManager.getInstance.deleteSituation()
+        Assert.Equal("c", SituationManager.getInstance.getSituation.getName)
+        Assert.Equal(2, SituationManager.getInstance.getSituation.getSituationIndex)
+        SituationManager.getInstance.deleteSituation()
+        Assert.Equal("a", SituationManager.getInstance.getSituation.getName)
+    End Sub
+
+End Class
