@@ -14,7 +14,7 @@ using System.Windows.Forms;
 
 namespace AxVIDEOCAPXLib
 {
-    public class AxVideoCapX : Control
+    public class AxVideoCapX : Control, System.ComponentModel.ISupportInitialize
     {
         private string file;
         private int lengthMS;
@@ -33,6 +33,9 @@ namespace AxVIDEOCAPXLib
             BackColor = Color.Black;
             repaint.Tick += (s, e) => Invalidate();
         }
+
+        public void BeginInit() { }
+        public void EndInit() { }
 
         public bool Preview { get; set; }
         public bool UseDeinterlace { get; set; }

@@ -179,12 +179,12 @@ Public Class ScaleForm
 		End If
         ' The form closes right after a choice, so each opening records at most one level, or two
         ' when both sides are meant.
-        Me.Dispose()
+        Me.Close()
 	End Sub
 	
 	Private Sub cancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cancelButton.Click
         ' Cancel closes without touching tempSit, so nothing is recorded.
-        Me.Dispose()
+        Me.Close()
 	End Sub
 	
 End Class
