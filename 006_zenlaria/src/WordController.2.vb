@@ -50,7 +50,7 @@ Partial Public Class WordController
 
             insertEmptyLines(2, 12)
 
-            Dim im As Image = Image.FromFile(GlobalData.vidarlogo2)
+            Dim im As Image = New Bitmap(Image.FromFile(GlobalData.vidarlogo2))
             ' InsertPicture takes a file path, so the logo is written to disk before it is
             ' inserted.
             im.Save("/temp2.bmp")

@@ -64,7 +64,7 @@ Partial Public Class WordController
             insertEmptyLines(2, 12)
             ' InsertPicture takes a file path, so the logo is first written to disk and then
             ' inserted.
-            Dim im As Image = Image.FromFile(GlobalData.vidarlogo2)
+            Dim im As Image = New Bitmap(Image.FromFile(GlobalData.vidarlogo2))
             im.Save("/temp2.bmp")
 
             If pages = 1 Then

@@ -86,7 +86,7 @@ Partial Public Class WordController
             ' The logo is rewritten to "/temp2.bmp" because InsertPicture takes a file path. The
             ' path resolves against the root of the current drive. The file is left in place
             ' afterward.
-            im = Image.FromFile(GlobalData.vidarlogo2)
+            im = New Bitmap(Image.FromFile(GlobalData.vidarlogo2))
             ' The .bmp name does not choose the format. Image.Save with only a path writes the
             ' image in its own raw format.
             im.Save("/temp2.bmp")
