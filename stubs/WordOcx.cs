@@ -1,6 +1,6 @@
 // Stand-in for the Word ActiveX control and Word behind it (neither can be had here): the
 // members the program calls. The document is kept as RTF and written to export.rtf next to the
-// program after each call; pictures go in line, at the size asked for.
+// program as it grows; pictures go in line, at the size asked for.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -19,6 +19,7 @@ namespace OcxStandIns
         private readonly List<string> fonts = new List<string>();
         private readonly List<int> colors = new List<int>();
         private StringBuilder body = new StringBuilder();
+        private string written;
 
         /// <summary>Word's version; "9.0" takes the layout with pictures in line.</summary>
         public string IsWordAvailable()
@@ -83,18 +84,32 @@ namespace OcxStandIns
             return Append(@"\page");
         }
 
+        /// <summary>While the font and colour tables stay as written, the file only grows at its end.</summary>
         private short Append(string rtf)
         {
             body.Append(rtf).Append("\n");
-            return Save();
+            if (Head() != written)
+                return Save();
+            using (FileStream file = new FileStream(File, FileMode.Open))
+            {
+                byte[] bytes = Encoding.ASCII.GetBytes(rtf + "\n}");
+                file.Seek(-1, SeekOrigin.End);
+                file.Write(bytes, 0, bytes.Length);
+            }
+            return 0;
         }
 
         private short Save()
         {
-            string head = @"{\rtf1\ansi\deff0{\fonttbl" + string.Concat(fonts.Select((f, i) => @"{\f" + i + " " + f + ";}"))
-                + @"}{\colortbl;" + string.Concat(colors.Select(c => @"\red" + (c & 255) + @"\green" + (c >> 8 & 255) + @"\blue" + (c >> 16 & 255) + ";")) + "}\n";
-            System.IO.File.WriteAllText(File, head + body + "}");
+            written = Head();
+            System.IO.File.WriteAllText(File, written + body + "}");
             return 0;
+        }
+
+        private string Head()
+        {
+            return @"{\rtf1\ansi\deff0{\fonttbl" + string.Concat(fonts.Select((f, i) => @"{\f" + i + " " + f + ";}"))
+                + @"}{\colortbl;" + string.Concat(colors.Select(c => @"\red" + (c & 255) + @"\green" + (c >> 8 & 255) + @"\blue" + (c >> 16 & 255) + ";")) + "}\n";
         }
     }
 }
