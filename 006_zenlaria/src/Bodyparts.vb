@@ -37,7 +37,7 @@ Imports System.Collections
 	End Function
 	
 	Function getBodypartsAsArray() As String()
-		Dim bodypartStrings(bodypartsArray.Count) As String
+		Dim bodypartStrings(bodypartsArray.Count - 1) As String
 		For i As Integer = 0 To bodypartsArray.Count - 1
 			Dim bp As Bodypart = bodypartsArray(i)
 			bodypartStrings(i) = bp.getBodypartAndPainAsString

@@ -469,7 +469,7 @@ Public Class DiscControllerXml
         Dim al As Object = New ArrayList
         While reader.Read
             If reader.Name = comment Then
-                Dim ut(al.count) As String
+                Dim ut(al.count - 1) As String
 
                 Dim i As Integer
                 For i = 0 To al.count - 1

@@ -232,7 +232,7 @@ Public Class OpenPanel
             returnList.Add(" " + CType(SituationManager.getInstance.getSituation(), PsychologicalSituation).getAnythingAlternative)
         End If
 
-        ReDim returnVector(returnList.Count)
+        ReDim returnVector(returnList.Count - 1)
         For index = 0 To returnList.Count - 1
             returnVector(index) = CType(returnList.Item(index), String)
         Next
