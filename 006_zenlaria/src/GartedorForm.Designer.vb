@@ -84,11 +84,11 @@ Partial Class GartedorForm
 		'
 		'imageListUp, imageListDown: blank placeholder images, one a button
 		'
-		Me.imageListUp.ImageSize = New System.Drawing.Size(24, 24)
-		Me.imageListDown.ImageSize = New System.Drawing.Size(24, 24)
+		Me.imageListUp.ImageSize = New System.Drawing.Size(16, 16)
+		Me.imageListDown.ImageSize = New System.Drawing.Size(16, 16)
 		For i As Integer = 0 To 16
-			Me.imageListUp.Images.Add(New System.Drawing.Bitmap(24, 24))
-			Me.imageListDown.Images.Add(New System.Drawing.Bitmap(24, 24))
+			Me.imageListUp.Images.Add(New System.Drawing.Bitmap(16, 16))
+			Me.imageListDown.Images.Add(New System.Drawing.Bitmap(16, 16))
 		Next
 		'
 		'toolbarLeft
@@ -98,9 +98,6 @@ Partial Class GartedorForm
 		Me.ToolBarButton3 = New System.Windows.Forms.ToolBarButton
 		Me.ToolBarButton4 = New System.Windows.Forms.ToolBarButton
 		Me.toolbarLeft.Buttons.AddRange(New System.Windows.Forms.ToolBarButton() {Me.ToolBarButton1, Me.ToolBarButton2, Me.ToolBarButton3, Me.ToolBarButton4})
-		For Each button As System.Windows.Forms.ToolBarButton In Me.toolbarLeft.Buttons
-			button.Style = System.Windows.Forms.ToolBarButtonStyle.ToggleButton
-		Next
 		Me.toolbarLeft.Dock = System.Windows.Forms.DockStyle.Left
 		Me.toolbarLeft.ButtonSize = New System.Drawing.Size(120, 100)
 		Me.toolbarLeft.Name = "toolbarLeft"
@@ -169,13 +166,13 @@ Partial Class GartedorForm
 		'
 		'Panel1
 		'
-		Me.Panel1.Location = New System.Drawing.Point(128, 48)
+		Me.Panel1.Location = New System.Drawing.Point(124, 30)
 		Me.Panel1.Size = New System.Drawing.Size(840, 612)
 		Me.Panel1.Name = "Panel1"
 		'
 		'VideoCap
 		'
-		Me.VideoCap.Location = New System.Drawing.Point(128, 48)
+		Me.VideoCap.Location = New System.Drawing.Point(124, 30)
 		Me.VideoCap.Size = New System.Drawing.Size(840, 612)
 		Me.VideoCap.Name = "VideoCap"
 		'
