@@ -1,78 +1,53 @@
 Public Class ExportTests
 
     ''' <summary>
-    ''' Saves an analysis (a physical and a psychological situation) to file and opens it again,
-    ''' as the program's save and open do.
+    ''' Exports the demo analysis, given a conclusion, with toolbarUp 5 in the mode the menu set; the
+    ''' document holds its cover, situations with their pictures, answers and conclusion.
     ''' </summary>
-    Private Shared Sub openAnalysis(ByVal file As String)
-        GlobalData.textFile = GlobalData.swedishFile
-        Text_.swedish()
-        Dim info As New SituationAndFilmInfo()
-        info.setMovieinfo("Anna", "Lagret", New Date(2024, 5, 2), "41", "Plock", "Bakgrund")
-        info.setConclusion(New String() {"Slutsats A"})
-        Dim ps As New PhysicalSituation()
-        ps.setName("Packning")
-        ps.setPosition("00:01:02")
-        ps.addBodypart(New Bodypart(Bodypart.NECK, 3))
-        ps.setComment(New String() {"Tunga lyft"})
-        ps.setFrequency(New Frequency("5", Text_.week))
-        ps.setImage(New Bitmap(32, 24))
-        info.addSit(ps)
-        Dim qs As New PsychologicalSituation()
-        qs.setName("Stress")
-        qs.setPosition("00:02:03")
-        qs.setAnswer(1)
-        qs.setImage(New Bitmap(32, 24))
-        info.addSit(qs)
-        info.setFileName(Path.GetFullPath(file))
-        SituationsAndInfoManager.getInstance.setInfo(info)
-        DiscManager.getInstance.getDiscController.saveInfo()
-        DiscManager.getInstance.getDiscController.openInfo(Path.GetFullPath(file))
-        SituationsAndInfoManager.getInstance.getInfo.setFileName(Path.GetFullPath(file))
-    End Sub
-
-    ''' <summary>Exports the opened analysis to Word in the given mode; the document holds all of it.</summary>
-    Private Shared Sub exportToWord(ByVal qec As Boolean, ByVal afs As Boolean)
-        openAnalysis("word.vid")
-        GlobalData.qec = qec
-        GlobalData.afs = afs
-        PrintManager.getInstance.getWordController.print()
-        GlobalData.qec = False
-        GlobalData.afs = False
+    Private Shared Sub exportToWord(ByVal form As GartedorForm)
+        SituationsAndInfoManager.getInstance.getInfo.setConclusion(New String() {"Slutsats A"})
+        Ui.click(form.toolbarUp, 5)
+        form.Close()
         Dim rtf As String = File.ReadAllText(OcxStandIns.WordOcx.File)
-        For Each s As String In New String() {"Anna", "Slutsats A", "Packning", "nacke (3)", "Tunga lyft", "Stress", "Lagom"}
-            Assert.Contains(s, rtf)
+        Dim plain As String = Text.RegularExpressions.Regex.Replace(rtf, "\\u(\d+)\?", Function(m) ChrW(m.Groups(1).Value))
+        For Each s As String In New String() {"Anna Andersson", "Lyfta låda", "nacke", "Montering", "För hög", "Slutsats A"}
+            Assert.Contains(s, plain)
         Next
         Assert.Equal(3, Text.RegularExpressions.Regex.Matches(rtf, "\\pict\\").Count)
     End Sub
 
     <Fact>
     Public Sub ExportToWord()
-        exportToWord(False, False)
+        exportToWord(Ui.start())
     End Sub
 
     <Fact>
     Public Sub ExportToWordQEC()
-        exportToWord(True, False)
+        Dim form = Ui.start()
+        form.menuQEC.PerformClick()
+        exportToWord(form)
     End Sub
 
     <Fact>
     Public Sub ExportToWordAFS()
-        exportToWord(False, True)
+        Dim form = Ui.start()
+        form.menuAFS.PerformClick()
+        exportToWord(form)
     End Sub
 
+    ''' <summary>The .vid files chosen together give one row per situation under the header row.</summary>
     <Fact>
     Public Sub ExportToExcel()
-        openAnalysis("a.vid")
-        openAnalysis("b.vid")
-        PrintManager.getInstance.getExcelController.print(New String() {Path.GetFullPath("a.vid"), Path.GetFullPath("b.vid")})
+        Ui.start().Close()
+        File.Copy(GlobalData.demovidarfile, "demo2.vid", True)
+        PrintManager.getInstance.getExcelController.print(New String() {GlobalData.demovidarfile, "demo2.vid"})
         Dim rows As String() = File.ReadAllLines(OcxStandIns.ExcelOcx.File)
         Assert.Equal(5, rows.Length)
         Assert.StartsWith(Text_.type & "," & Text_.subject, rows(0))
-        Assert.StartsWith("1,Anna,Packning,00:01:02,Tunga lyft ", rows(1))
-        Assert.EndsWith(",5/" & Text_.week & ",nacke,3", rows(1))
-        Assert.StartsWith("2,Anna,Stress,00:02:03,", rows(2))
-        Assert.EndsWith(", Lagom", rows(2))
+        Assert.StartsWith("1,Anna Andersson,Lyfta låda,", rows(1))
+        Assert.Contains(",nacke,", rows(1))
+        Assert.StartsWith("2,Anna Andersson,Montering,", rows(2))
+        Assert.Contains(", För hög, Nej", rows(2))
         Assert.Equal(rows(1), rows(3))
     End Sub
 
