@@ -125,7 +125,7 @@ Public Class DiscControllerXml
             ElseIf xmlr.Name() = psychicsituation Then
                 sam.addSit(readPsychicSituation(xmlr))
 
-            ElseIf xmlr.Name() = fileName Then
+            ElseIf xmlr.Name() = filenameTag Then
                 sam.setFileName(xmlr.ReadElementString)
 
             ElseIf xmlr.Name() = afs Then

@@ -49,6 +49,7 @@ Public Class ExportTests
         Assert.StartsWith("2,Anna Andersson,Montering,", rows(2))
         Assert.Contains(", För hög, Nej", rows(2))
         Assert.Equal(rows(1), rows(3))
+        Assert.Equal(GlobalData.demovidarfile, SituationsAndInfoManager.getInstance.getInfo.getFileName)
     End Sub
 
 End Class
