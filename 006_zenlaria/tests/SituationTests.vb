@@ -56,6 +56,25 @@ Public Class SituationTests
         Assert.False(q.hasFilmSeq)
     End Sub
 
+    <Fact>
+    Public Sub NewPhysicalSituationFromTheFilmKeepsItsSequence()
+        Dim form = Ui.start()
+        Dim info As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        Dim before As Integer = info.getNumberOfSits
+        Ui.click(form.toolbarLeft, 0)
+        form.menuSaveFilmSeq.Checked = True
+        Ui.click(form.toolbarLeft, 2)
+        Dim panel = CType(form.Panel1.Controls(0), PhysicalSituationPanel)
+        panel.workMomentComboBox.Text = "Packing"
+        panel.okButton.PerformClick()
+        Assert.Equal(before + 1, info.getNumberOfSits)
+        Dim added As Situation = info.getSits(before)
+        Assert.Equal("Packing", added.getName)
+        Assert.Equal(File.ReadAllBytes("seq.avi"), System.Text.Encoding.GetEncoding(1252).GetBytes(added.getFilmSeq))
+        Assert.True(form.VideoCap.Visible)
+        form.Close()
+    End Sub
+
     ' The panel shows the situation it edits, but writes to tempSit only what the user changes.
     <Fact>
     Public Sub SituationPanelWritesFrequencyOnlyWhenEdited()
