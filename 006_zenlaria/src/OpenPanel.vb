@@ -128,7 +128,7 @@ Public Class OpenPanel
                 regionsLabel.Text = Text_.answers & ":"
                 answersTextBox.Lines = getAnswers()
             End If
-            commentTextBox2.Lines = SituationManager.getInstance.getSituation.getComment
+            commentTextBox2.Lines = If(SituationManager.getInstance.getSituation.getComment, New String() {})
             pictureBox.Image = SituationManager.getInstance.getSituation.getImage
             ' Keeps the form's delete-film-sequence menu item in step with the current situation.
             If SituationManager.getInstance.getSituation.hasFilmSeq Then
