@@ -118,6 +118,8 @@ Partial Public Class MovieDialogPanel
         '
         Me.dateTimePicker.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dateTimePicker.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        ' Mono draws a Custom picker with no CustomFormat empty; Windows falls back to the short date.
+        Me.dateTimePicker.CustomFormat = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
         Me.dateTimePicker.Location = New System.Drawing.Point(77, 347)
         Me.dateTimePicker.Name = "dateTimePicker"
         Me.dateTimePicker.TabIndex = 4

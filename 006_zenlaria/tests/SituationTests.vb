@@ -124,4 +124,18 @@ Public Class SituationTests
         Assert.Equal("a", SituationManager.getInstance.getSituation.getName)
     End Sub
 
+    <Fact>
+    Public Sub NewAnalysisGetsTheLastSavedMovieInfo()
+        Dim form = Ui.start()
+        DiscManager.getInstance.getDiscController.saveMovieInfo()
+        Ui.click(form.toolbarUp, 0)
+        Dim panel = CType(form.Panel1.Controls(0), MovieDialogPanel)
+        Assert.Equal(0, SituationsAndInfoManager.getInstance.getInfo.getNumberOfSits)
+        panel.okButton.PerformClick()
+        Assert.Equal("Verkstaden", SituationsAndInfoManager.getInstance.getInfo.getMovieInfo.getPlace)
+        Assert.Equal("Verkstaden", panel.placeBox.Text)
+        Assert.False(GlobalData.isSaved)
+        form.Close()
+    End Sub
+
 End Class
