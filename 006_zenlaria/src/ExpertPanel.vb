@@ -167,9 +167,12 @@ Public Class ExpertPanel
             tabpage2.Location = New Point(0, 0)
             tabControlTemp.Size = New Size(510, 546)
             tabControlTemp.Location = New Point(15, 20)
+            ' The inner strips fit inside their 503-wide pages. At 510 they ran past them, and Mono
+            ' then left the last tab on the full first row, out of sight, instead of wrapping it.
+            tabControl.Size = New Size(497, 546)
             tabControl.Location = New Point(0, 0)
             tabControl2.Location = New Point(0, 0)
-            tabControl2.Size = New Size(510, 546)
+            tabControl2.Size = New Size(497, 546)
         End If
 
         ' rightPanel runs past the 840x612 panel on the right and bottom, so the panel clips it.
