@@ -1,0 +1,55 @@
+Public Class ExportTests
+
+    ''' <summary>
+    ''' Exports the demo analysis, given a conclusion, with toolbarUp 5 in the mode the menu set; the
+    ''' document holds its cover, situations with their pictures, answers and conclusion.
+    ''' </summary>
+    Private Shared Sub exportToWord(ByVal form As GartedorForm)
+        SituationsAndInfoManager.getInstance.getInfo.setConclusion(New String() {"Slutsats A"})
+        Ui.click(form.toolbarUp, 5)
+        form.Close()
+        Dim rtf As String = File.ReadAllText(OcxStandIns.WordOcx.File)
+        Dim plain As String = Text.RegularExpressions.Regex.Replace(rtf, "\\u(\d+)\?", Function(m) ChrW(m.Groups(1).Value))
+        For Each s As String In New String() {"Anna Andersson", "Lyfta låda", "nacke", "Montering", "För hög", "Slutsats A"}
+            Assert.Contains(s, plain)
+        Next
+        Assert.Equal(3, Text.RegularExpressions.Regex.Matches(rtf, "\\pict\\").Count)
+    End Sub
+
+    <Fact>
+    Public Sub ExportToWord()
+        exportToWord(Ui.start())
+    End Sub
+
+    <Fact>
+    Public Sub ExportToWordQEC()
+        Dim form = Ui.start()
+        form.menuQEC.PerformClick()
+        exportToWord(form)
+    End Sub
+
+    <Fact>
+    Public Sub ExportToWordAFS()
+        Dim form = Ui.start()
+        form.menuAFS.PerformClick()
+        exportToWord(form)
+    End Sub
+
+    ''' <summary>The .vid files chosen together give one row per situation under the header row.</summary>
+    <Fact>
+    Public Sub ExportToExcel()
+        Ui.start().Close()
+        File.Copy(GlobalData.demovidarfile, "demo2.vid", True)
+        PrintManager.getInstance.getExcelController.print(New String() {GlobalData.demovidarfile, "demo2.vid"})
+        Dim rows As String() = File.ReadAllLines(OcxStandIns.ExcelOcx.File)
+        Assert.Equal(5, rows.Length)
+        Assert.StartsWith(Text_.type & "," & Text_.subject, rows(0))
+        Assert.StartsWith("1,Anna Andersson,Lyfta låda,", rows(1))
+        Assert.Contains(",nacke,", rows(1))
+        Assert.StartsWith("2,Anna Andersson,Montering,", rows(2))
+        Assert.Contains(", För hög, Nej", rows(2))
+        Assert.Equal(rows(1), rows(3))
+        Assert.Equal(GlobalData.demovidarfile, SituationsAndInfoManager.getInstance.getInfo.getFileName)
+    End Sub
+
+End Class
