@@ -7,14 +7,12 @@ Public Class ConclusionPanel2
     Inherits ExpertTabPage
 
     Private panel1 As Panel
-    Dim tempsit As PhysicalSituation
 
     Public Sub New(ByRef tempsit As PhysicalSituation)
         MyBase.New()
         InitializeComponent()
         addLinkLabel()
         Me.Text = "Slutsats"
-        Me.tempsit = tempsit
         panel1 = ConclusionPanel.newListPanel(Me)
         setText()
     End Sub
