@@ -67,7 +67,7 @@ Public Class ExpertSituationPanel
         commentRight.Multiline = True
         ' commentRight is already wired through WithEvents, so filling it here raises TextChanged
         ' when the comment is not empty. That writes the same lines back to tempsit.
-        commentRight.Lines = SituationManager.getInstance().getSituation().getComment()
+        commentRight.Lines = If(SituationManager.getInstance().getSituation().getComment(), New String() {})
 
         ' This regular font replaces the bold one set above, so the comment box shows regular
         ' text.

@@ -93,7 +93,10 @@ Public Class GartedorForm
 		Panel1.Size = New Size(840, 612)
 
 		'open demofile
+		' The demo analysis carries no expert mode, so the remembered one is put back after it.
+		Dim storedQec As Boolean = menuQEC.Checked, storedAfs As Boolean = menuAFS.Checked
 		open(GlobalData.demovidarfile)
+		If storedQec Then qecClicked() Else If storedAfs Then afsClicked()
 		initMedia(GlobalData.demoFilm)
 
 		currentPanel = New OpenPanel(Me, Panel1.Size)
