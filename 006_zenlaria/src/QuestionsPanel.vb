@@ -333,7 +333,8 @@ Public Class QuestionsPanel
 
 #Region "-------------------------moveEverythingBelow()----------------------------"
     ''' <summary>
-    ''' Shifts every element after alternative alt by dif pixels, including the free-text box.
+    ''' Shifts every element after alternative alt by dif pixels, including the questions and the
+    ''' free-text box.
     ''' Negative dif moves them up.
     ''' </summary>
     Private Sub moveEverythingBelow(ByVal alt As Integer, ByVal dif As Integer)
@@ -355,6 +356,9 @@ Public Class QuestionsPanel
             Next
         Next
 
+        For Each q As Label In questions
+            If q.Location.Y > alternativeBoxes(alt).Location.Y Then q.Location = New Point(10, q.Location.Y + dif)
+        Next
         'and the textbox
         anythingTextBox.Location = New Point(35, CInt(anythingTextBox.Location.Y + dif))
     End Sub

@@ -138,4 +138,133 @@ Public Class SituationTests
         form.Close()
     End Sub
 
+    ' Presses the button with this text in the message box the next call shows.
+    Private Sub answer(ByVal text As String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   For Each c As Control In f.Controls
+                                       If TypeOf c Is Button AndAlso c.Text = text Then t.Stop() : CType(c, Button).PerformClick() : Return
+                                   Next
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Fact>
+    Public Sub PhysicalSituationAlsoPsychosocialMakesItsTwin()
+        Dim form = Ui.start()
+        Dim info As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        Dim before As Integer = info.getNumberOfSits
+        Ui.click(form.toolbarLeft, 0)
+        Ui.click(form.toolbarDown, 10)
+        Dim phys = CType(form.Panel1.Controls(0), PhysicalSituationPanel)
+        phys.workMomentComboBox.Text = "Packing"
+        phys.bothButton.PerformClick()
+        CType(form.Panel1.Controls(0), PsychicSituationPanel).okButton.PerformClick()
+        Dim a As Situation = info.getSits(before), b As Situation = info.getSits(before + 1)
+        Assert.True(a.isPhysical)
+        Assert.False(b.isPhysical)
+        Assert.Equal("Packing", b.getName)
+        Assert.Equal(a.getPosition, b.getPosition)
+        Assert.True(form.VideoCap.Visible)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AfsSituationFromTheFilmKeepsItsAssessment()
+        Dim form = Ui.start()
+        Dim info As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        form.menuAFS.PerformClick()
+        Ui.click(form.toolbarLeft, 0)
+        Ui.click(form.toolbarDown, 16)
+        Dim phys = CType(form.Panel1.Controls(0), PhysicalSituationPanel)
+        phys.workMomentComboBox.Text = "Packing"
+        Assert.False(phys.bothButton.Enabled)
+        phys.afsButton.PerformClick()
+        Dim expert = CType(form.Panel1.Controls(0), ExpertPanel)
+        Dim lift = CType(expert.tabControl.TabPages(0), LiftPanel)
+        lift.radiobutton12.PerformClick()
+        lift.radiobutton24.PerformClick()
+        expert.okButton.PerformClick()
+        CType(form.Panel1.Controls(0), PhysicalSituationPanel).okButton.PerformClick()
+        Dim added As PhysicalSituation = info.getSits(info.getNumberOfSits - 1)
+        Assert.Equal("Packing", added.getName)
+        Assert.Equal(3, added.getExpertData.getAfsAnswer(2))
+        form.menuAFS.PerformClick()
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PsychosocialSituationAsksTheQuestionsOfTheLanguage()
+        Dim form = Ui.start()
+        form.menuEnglish.PerformClick()
+        Ui.click(form.toolbarLeft, 0)
+        Ui.click(form.toolbarDown, 11)
+        Dim psy = CType(form.Panel1.Controls(0), PsychicSituationPanel)
+        Dim q = CType(psy.Controls(psy.Controls.Count - 1), QuestionsPanel)
+        Dim tooHigh = CType(q.Controls("altBox0"), CheckBox)
+        Assert.Equal("Too high", tooHigh.Text)
+        tooHigh.Checked = True
+        Dim nowAndThen = CType(q.Controls("folAlt1alt0"), CheckBox)
+        Assert.Equal("Now and then during the week", nowAndThen.Text)
+        For Each c As Control In q.Controls
+            If c.Text = "Do you get support from colleagues and managers?" Then Assert.True(c.Top >= nowAndThen.Bottom)
+        Next
+        nowAndThen.Checked = True
+        psy.workMomentComboBox.Text = "Call"
+        psy.okButton.PerformClick()
+        Dim added As PsychologicalSituation = SituationManager.getInstance.getSituation
+        Assert.Equal(New Object() {0, 101}, added.getAnswers.ToArray)
+        form.Close()
+        Text_.swedish()
+    End Sub
+
+    <Fact>
+    Public Sub EditAndDeleteFromTheOpenView()
+        Dim form = Ui.start()
+        Dim info As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        Ui.click(form.toolbarUp, 9)
+        Dim panel = CType(form.Panel1.Controls(0), PhysicalSituationPanel)
+        panel.workMomentComboBox.Text = "Renamed"
+        panel.okButton.PerformClick()
+        Assert.Equal("Renamed", CType(form.Panel1.Controls(0), OpenPanel).workMomentTextBox.Text)
+        DiscManager.getInstance.getDiscController.saveCurrentImage("current.jpg")
+        Assert.Equal(SituationManager.getInstance.getSituation.getImage.Size, Image.FromFile("current.jpg").Size)
+        answer("Yes")
+        Ui.click(form.toolbarUp, 10)
+        Assert.Equal(1, info.getNumberOfSits)
+        Assert.Equal("Montering", CType(form.Panel1.Controls(0), OpenPanel).workMomentTextBox.Text)
+        Assert.False(GlobalData.isSaved)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SaveThenOpenThroughTheForm()
+        Dim form = Ui.start()
+        Dim info As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        info.setFileName(Path.GetFullPath("form.vid"))
+        CType(form.Panel1.Controls(0), OpenPanel).subjectTextBox.Text = "Bertil"
+        Ui.click(form.toolbarUp, 2)
+        Assert.True(GlobalData.isSaved)
+        Assert.Equal("Bertil", DiscManager.getInstance.getDiscController.openMovieInfo.getPerson)
+        SituationsAndInfoManager.getInstance.resetInfo()
+        GetType(GartedorForm).GetMethod("open", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, New Type() {GetType(String)}, Nothing).Invoke(form, New Object() {"form.vid"})
+        Assert.Equal("Bertil", CType(form.Panel1.Controls(0), OpenPanel).subjectTextBox.Text)
+        Assert.Equal(2, SituationsAndInfoManager.getInstance.getInfo.getNumberOfSits)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub QuitAsksToSaveFirst()
+        Dim form = Ui.start()
+        form.isSaved(False)
+        answer("Cancel")
+        form.menuQuit.PerformClick()
+        Assert.False(form.IsDisposed)
+        answer("No")
+        form.menuQuit.PerformClick()
+        Assert.True(form.IsDisposed)
+    End Sub
+
 End Class
