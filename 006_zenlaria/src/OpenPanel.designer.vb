@@ -43,6 +43,7 @@ Partial Class OpenPanel
         Me.TabPage1 = New System.Windows.Forms.TabPage
         Me.TabPage2 = New System.Windows.Forms.TabPage
         Me.pictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.commentTextBox1.Multiline = True
         Me.commentTextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.answersTextBox.Multiline = True
