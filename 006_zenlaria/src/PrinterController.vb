@@ -79,13 +79,13 @@ Public Class PrinterController
         If onlyOneSituation = True Then
             ' With qec set, a physical situation gets the QEC layout, and with afs set the AFS
             ' layout. Every other case, including a non-physical situation, goes to
-            ' printQECSituation.
+            ' printNormalSituation.
             If GlobalData.qec = True And situation.isPhysical Then
                 printQECSituation(e)
             ElseIf GlobalData.afs = True And situation.isPhysical Then
                 printAFSSituation(e)
             Else
-                printQECSituation(e)
+                printNormalSituation(e)
             End If
         Else
             ' Both expert modes share printExpertAll, which chooses the QEC or AFS situation
