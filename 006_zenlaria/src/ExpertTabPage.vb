@@ -24,7 +24,7 @@ Partial Public MustInherit Class ExpertTabPage
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
         ' Opens the regulation page in the default browser.
-        System.Diagnostics.Process.Start("http://www.av.se/lagochratt/afs/afs1998_01.aspx")
+        System.Diagnostics.Process.Start("xdg-open", "http://www.av.se/lagochratt/afs/afs1998_01.aspx")
     End Sub
 
 End Class

@@ -1361,7 +1361,7 @@ Public Class GartedorForm
 	End Sub
 
        Private Sub help_()
-           System.Diagnostics.Process.Start(GlobalData.manual)
+           System.Diagnostics.Process.Start("xdg-open", GlobalData.manual)
        End Sub
 
        ''' <summary>
@@ -1610,7 +1610,7 @@ Public Class GartedorForm
 	End Sub
 
 	Private Sub menuObroliaWeb_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menuObroliaWeb.Click
-		System.Diagnostics.Process.Start(GlobalData.aliWeb)
+		System.Diagnostics.Process.Start("xdg-open", GlobalData.aliWeb)
 	End Sub
 
 	Private Sub timeLabelTimer_Tick(ByVal Sender As Object, ByVal e As EventArgs) Handles timeLabelTimer.Tick

@@ -1019,7 +1019,7 @@ Public Class PrinterController
         e.Graphics.DrawString(score.ToString + " (" + levelText + ")", printFont2, Brushes.Black, 160, 1005)
 
         e.Graphics.DrawString(Text_.handHead, printFont2, Brushes.Black, 250, 990)
-        score = (CType(situation, PhysicalSituation)).getExpertData.getBackScore()
+        score = (CType(situation, PhysicalSituation)).getExpertData.getHandScore()
         If score < 21 Then
             levelText = Text_.qeclevel1
         ElseIf score < 31 Then
