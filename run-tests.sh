@@ -7,7 +7,10 @@ dotnet build 006_zenlaria/tests/zenlaria.Tests.vbproj -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 cd 006_zenlaria/tests/bin/Debug/net48
 set +e
-MONO_IOMAP=all xvfb-run -a mono "$runner" zenlaria.Tests.dll -parallel none -noshadow | tee /tmp/zenlaria-tests.log
+# A UTF-8 locale, as a desktop has (without one, Mono writes the analysis files in ASCII). A run
+# that hangs on a dialog prints Mono's thread dump (SIGQUIT) and is stopped.
+export LC_ALL=C.UTF-8
+MONO_IOMAP=all xvfb-run -a timeout -s QUIT -k 20 1200 mono "$runner" zenlaria.Tests.dll -parallel none -noshadow | tee /tmp/zenlaria-tests.log
 rc=${PIPESTATUS[0]}
 set -e
 line=$(grep -o "Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*" /tmp/zenlaria-tests.log | tail -1)

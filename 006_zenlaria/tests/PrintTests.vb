@@ -21,7 +21,7 @@ Public Class PrintTests
                                                f.Close()
                                            End If
                                            Exit For
-                                       ElseIf f.AcceptButton IsNot Nothing Then
+                                       ElseIf f.Visible AndAlso f.AcceptButton IsNot Nothing Then
                                            f.AcceptButton.PerformClick()
                                            Exit For
                                        End If

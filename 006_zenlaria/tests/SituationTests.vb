@@ -138,13 +138,14 @@ Public Class SituationTests
         form.Close()
     End Sub
 
-    ' Presses the button with this text in the message box the next call shows.
+    ' Presses the button with this text in the message box the next call shows (forms left hidden
+    ' by earlier tests, such as the printing progress with its Cancel, are passed by).
     Private Sub answer(ByVal text As String)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
                                    For Each c As Control In f.Controls
-                                       If TypeOf c Is Button AndAlso c.Text = text Then t.Stop() : CType(c, Button).PerformClick() : Return
+                                       If TypeOf c Is Button AndAlso c.Visible AndAlso c.Text = text Then t.Stop() : CType(c, Button).PerformClick() : Return
                                    Next
                                Next
                            End Sub
