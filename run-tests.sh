@@ -3,7 +3,11 @@
 # Mono and Xvfb, from the folder that holds the program's data files.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build 006_zenlaria/tests/zenlaria.Tests.vbproj -nologo -v q
+if dotnet --version >/dev/null 2>&1; then
+  dotnet build 006_zenlaria/tests/zenlaria.Tests.vbproj -nologo -v q
+else
+  ./build-without-sdk.sh
+fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 cd 006_zenlaria/tests/bin/Debug/net48
 set +e
