@@ -46,7 +46,7 @@ done
 resources=()
 for resx in 006_zenlaria/src/*.resx; do
   name=zenlaria.$(basename "$resx" .resx).resources
-  (cd "$(dirname "$resx")" && resgen "$(basename "$resx")" "$OLDPWD/$obj/$name" >/dev/null)
+  (cd "$(dirname "$resx")" && resgen "$(basename "$resx")" "$OLDPWD/$obj/$name")
   resources+=(-resource:$obj/$name)
 done
 echo '<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("zenlaria.Tests")>' >$obj/AssemblyInfo.vb
