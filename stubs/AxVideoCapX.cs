@@ -4,7 +4,8 @@
 // ffprobe gives the length and ffmpeg the frame at the player's position, which runs on a
 // clock while the player is started. The camera has no device: its frames are blank and its
 // timecode is a clock since it was connected, as hex digits hhmmssff. A capture is written
-// to seq.avi with ffmpeg.
+// to seq.avi with ffmpeg. Like the control, it takes the focus when clicked, and the left and
+// right arrow keys as its own input keys, so they reach the form's key preview.
 using System;
 using System.Diagnostics;
 using System.Drawing;
@@ -176,6 +177,17 @@ namespace AxVIDEOCAPXLib
                 File.Delete(still);
                 return frame;
             }
+        }
+
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            Focus();
+            base.OnMouseDown(e);
+        }
+
+        protected override bool IsInputKey(Keys keyData)
+        {
+            return keyData == Keys.Left || keyData == Keys.Right || base.IsInputKey(keyData);
         }
 
         protected override void OnPaint(PaintEventArgs e)

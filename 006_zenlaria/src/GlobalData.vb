@@ -22,7 +22,7 @@ Public Class GlobalData
     Public Shared tempQFile As String = "temp.txt"
     Public Shared isSaved As Boolean = True
 
-    Public Shared aliWeb = "www.vendor.example"
+    Public Shared aliWeb = "http://www.vendor.example"
     ''' <summary>
     ''' All three manuals name the same file.
     ''' </summary>

@@ -111,7 +111,7 @@ Public Class PrintTests
         form.Close()
         Dim handed As String() = File.ReadAllLines("opened.txt")
         Array.Sort(handed)
-        Assert.Equal(New String() {"http://www.av.se/lagochratt/afs/afs1998_01.aspx", GlobalData.manual, GlobalData.aliWeb}, handed)
+        Assert.Equal(New String() {"http://www.av.se/lagochratt/afs/afs1998_01.aspx", "http://www.vendor.example", GlobalData.manual}, handed)
     End Sub
 
     Private Shared Function linkIn(ByVal c As Control) As LinkLabel

@@ -39,17 +39,18 @@ Public Class StartTests
         Dim paused As Integer = form.VideoCap.PlayerGetPos()
         Ui.click(form.toolbarDown, 5)
         Assert.Equal(paused + 100, form.VideoCap.PlayerGetPos())
-        Dim onKeyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        onKeyDown.Invoke(form, New Object() {New KeyEventArgs(Keys.Left)})
-        Assert.Equal(paused, form.VideoCap.PlayerGetPos())
         Ui.click(form.toolbarDown, 1)
         Ui.wait(1100)
         Ui.click(form.toolbarDown, 3)
-        Assert.Equal(paused + 1000, form.VideoCap.PlayerGetPos())
+        Assert.Equal(paused + 1100, form.VideoCap.PlayerGetPos())
         Ui.click(form.toolbarDown, 0)
         Ui.wait(600)
         Assert.True(form.VideoCap.PlayerGetPos() < form.VideoCap.PlayerGetLenMS())
-        form.Close()
+        Ui.click(form.toolbarDown, 3)
+        paused = form.VideoCap.PlayerGetPos()
+        form.VideoCap.Focus()
+        Ui.type(form, "{RIGHT}{RIGHT}{LEFT}")
+        Assert.Equal(paused + 100, form.VideoCap.PlayerGetPos())
     End Sub
 
     <Fact>
