@@ -813,7 +813,7 @@ Public Class GartedorForm
 			Dim res As DialogResult = MessageBox.Show(Text_.checkCameraConnection, Text_.cameraError, MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
 
-		setToolbarButtons(0)
+		filmStarted()
 		videoCap.Preview = True
 		videoCap.UseDeinterlace = True
 		videoCap.Show()
@@ -831,7 +831,7 @@ Public Class GartedorForm
 	Public Sub initMedia(ByVal file As String)
 		'hide panel
 		Panel1.Hide()
-		setToolbarButtons(0)
+		filmStarted()
 
 		videoCap.Size = Panel1.Size
 		videoCap.Location = Panel1.Location

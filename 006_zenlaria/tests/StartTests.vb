@@ -46,11 +46,18 @@ Public Class StartTests
         Ui.click(form.toolbarDown, 0)
         Ui.wait(600)
         Assert.True(form.VideoCap.PlayerGetPos() < form.VideoCap.PlayerGetLenMS())
-        Ui.click(form.toolbarDown, 3)
-        paused = form.VideoCap.PlayerGetPos()
+        form.Close()
+    End Sub
+
+    ''' <summary>The film stands opened at its start; the arrow keys typed on it step it.</summary>
+    <Fact>
+    Public Sub arrowKeysOnTheFilmStepIt()
+        Dim form = Ui.start()
+        Ui.click(form.toolbarLeft, 0)
         form.VideoCap.Focus()
-        Ui.type(form, "{RIGHT}{RIGHT}{LEFT}")
-        Assert.Equal(paused + 100, form.VideoCap.PlayerGetPos())
+        Ui.type(form, "{RIGHT 12}{LEFT 2}")
+        Assert.Equal(1000, form.VideoCap.PlayerGetPos())
+        Assert.Equal("00:00:01", form.timeLabel.Text)
     End Sub
 
     <Fact>

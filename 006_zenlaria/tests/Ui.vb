@@ -31,7 +31,7 @@ Public Module Ui
         Dim display = XOpenDisplay(IntPtr.Zero)
         XSetInputFocus(display, form.Handle, 1, IntPtr.Zero)
         XCloseDisplay(display)
-        Dim timer As New Timer With {.Interval = 200}
+        Dim timer As New Timer With {.Interval = 500}
         Dim typed = False
         AddHandler timer.Tick, Sub()
                                    If typed Then
