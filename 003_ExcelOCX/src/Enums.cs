@@ -65,19 +65,18 @@ namespace Excel_OCX
     public enum HorizontalTextType
     {
         /// <summary>
-        /// Center shares -4108 with VerticalTextType.xloVAlignCenter, while the other horizontal
-        /// values are positive except this one, so the sign alone doesn't tell the axis.
+        /// Center shares -4108 with VerticalTextType.xloVAlignCenter, and several other horizontal
+        /// values are negative too, so the sign alone doesn't tell the axis.
         /// </summary>
         xloHAlignCenter = -4108,
         /// <summary>
-        /// These horizontal values are positive, whereas the matching vertical members in
-        /// VerticalTextType are negative (4117 here versus -4117 there), so the two enums can't be
-        /// swapped by casting.
+        /// These horizontal values are negative, like the matching vertical members in
+        /// VerticalTextType (-4117 in both), so the number alone doesn't tell the axis.
         /// </summary>
-        xloHAlignDistributed = 4117,
-        xloHAlignJustify = 4130,
-        xloHAlignLeft = 4131,
-        xloHAlignRight = 4152,
+        xloHAlignDistributed = -4117,
+        xloHAlignJustify = -4130,
+        xloHAlignLeft = -4131,
+        xloHAlignRight = -4152,
         xloHAlignCenterAcrossSelection = 7,
         xloHAlignFill = 5,
         xloHAlignGeneral = 1,
