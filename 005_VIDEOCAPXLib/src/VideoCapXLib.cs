@@ -7,7 +7,7 @@ namespace VIDEOCAPXLib{
 	/// <summary>
 	/// VideoCapX Control. 
 	/// </summary>
-	[GuidAttribute("912FB007-DD9A-11D3-BD8D-DAAFCB8D9378")]
+	[GuidAttribute("912FB005-DD9A-11D3-BD8D-DAAFCB8D9378")]
 	[ComVisible(true)]
 	[TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
 	[CoClass(typeof(VideoCapXClass))]
