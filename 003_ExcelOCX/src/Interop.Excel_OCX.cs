@@ -478,13 +478,6 @@ namespace Excel_OCX {
         xloIT = 254,
         xloIU = 255,
         xloIV = 256,
-        lngType = xlo_A,
-        subject = xlo_B,
-        situationNo = xlo_C,
-        positionOnTape = xlo_D,
-        comment = xlo_E,
-        frequency = xlo_F,
-        data = xlo_G,
     }
 
     [GuidAttribute("D6DFF866-D410-4592-8B04-977C346A892C")]

@@ -84,10 +84,6 @@ namespace Word_OCX {
         
         wdoAnimationNone = 0,
         
-        wdAnimationNone = wdoAnimationNone,
-        
-        AnimationNone = wdoAnimationNone,
-        
         wdoAnimationShimmer = 6,
         
         wdoAnimationSparkleText = 3,
@@ -264,12 +260,6 @@ namespace Word_OCX {
         
         wdoColorBlack = 0,
         
-        wdBlack = wdoColorBlack,
-        
-        wdColorBlack = wdoColorBlack,
-        
-        ColorBlack = wdoColorBlack,
-        
         wdoColorBlue = 16711680,
         
         wdoColorBlueGray = 10053222,
@@ -413,12 +403,6 @@ namespace Word_OCX {
         
         wdoEndofDoc = 0,
         
-        wdInsertionPointBoldItalic = wdoEndofDoc,
-        
-        wdEnd = wdoEndofDoc,
-        
-        InsertionPointTypeAt = wdoEndofDoc,
-        
         wdoPage = 1,
         
         wdoCurLine = 2,
@@ -473,11 +457,7 @@ namespace Word_OCX {
         
         wdoAlignParagraphLeft = 0,
         
-        wdAlignParagraphLeft = wdoAlignParagraphLeft,
-        
         wdoAlignParagraphCenter = 1,
-        
-        paragraphAlignCenter = wdoAlignParagraphCenter,
         
         wdoAlignParagraphRight = 2,
     }

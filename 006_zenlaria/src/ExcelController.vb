@@ -47,13 +47,13 @@ Partial Public Class ExcelController
             ' andra parametern är radnummret där den ska stå
             ' tredje parameter är kolumnnumret
 
-            ExcelOCX.SingleLineTextToExcel(Text_.type, usedColum, Excel_OCX.ColType.lngType)
-            ExcelOCX.SingleLineTextToExcel(Text_.subject, usedColum, Excel_OCX.ColType.subject)
-            ExcelOCX.SingleLineTextToExcel(Text_.situationNo, usedColum, ColType.situationNo)
-            ExcelOCX.SingleLineTextToExcel(Text_.positionOnTape, usedColum, Excel_OCX.ColType.positionOnTape)
-            ExcelOCX.SingleLineTextToExcel(Text_.comment, usedColum, ColType.comment)
-            ExcelOCX.SingleLineTextToExcel(Text_.frequency, usedColum, Excel_OCX.ColType.frequency)
-            ExcelOCX.SingleLineTextToExcel(Text_.data, usedColum, Excel_OCX.ColType.data)
+            ExcelOCX.SingleLineTextToExcel(Text_.type, usedColum, Excel_OCX.ColType.xlo_A)
+            ExcelOCX.SingleLineTextToExcel(Text_.subject, usedColum, Excel_OCX.ColType.xlo_B)
+            ExcelOCX.SingleLineTextToExcel(Text_.situationNo, usedColum, ColType.xlo_C)
+            ExcelOCX.SingleLineTextToExcel(Text_.positionOnTape, usedColum, Excel_OCX.ColType.xlo_D)
+            ExcelOCX.SingleLineTextToExcel(Text_.comment, usedColum, ColType.xlo_E)
+            ExcelOCX.SingleLineTextToExcel(Text_.frequency, usedColum, Excel_OCX.ColType.xlo_F)
+            ExcelOCX.SingleLineTextToExcel(Text_.data, usedColum, Excel_OCX.ColType.xlo_G)
 
             Dim j As Integer
             Dim k As Integer
@@ -87,19 +87,19 @@ Partial Public Class ExcelController
                     '=================Physical ================
                     If s.Item(j).isphysical Then
                         '=================Situation=================
-                        ExcelOCX.SingleLineTextToExcel("1", usedColum, Excel_OCX.ColType.lngType)
+                        ExcelOCX.SingleLineTextToExcel("1", usedColum, Excel_OCX.ColType.xlo_A)
                     Else
                         ' The type column holds 1 for physical situations and 2 for all others.
-                        ExcelOCX.SingleLineTextToExcel("2", usedColum, Excel_OCX.ColType.lngType)
+                        ExcelOCX.SingleLineTextToExcel("2", usedColum, Excel_OCX.ColType.xlo_A)
                     End If
                     '=================Person=================
-                    ExcelOCX.SingleLineTextToExcel(person, usedColum, Excel_OCX.ColType.subject)
+                    ExcelOCX.SingleLineTextToExcel(person, usedColum, Excel_OCX.ColType.xlo_B)
                     '=================Name=================
                     name = s.Item(j).getName()
-                    ExcelOCX.SingleLineTextToExcel(name, usedColum, Excel_OCX.ColType.situationNo)
+                    ExcelOCX.SingleLineTextToExcel(name, usedColum, Excel_OCX.ColType.xlo_C)
                     '================Position================
                     position = s.Item(j).getposition()
-                    ExcelOCX.SingleLineTextToExcel(position, usedColum, Excel_OCX.ColType.positionOnTape)
+                    ExcelOCX.SingleLineTextToExcel(position, usedColum, Excel_OCX.ColType.xlo_D)
                     '================Comment==================
                     time = s.Item(j).getTimeUnit()
                     frequency = s.Item(j).getNumberOfTimes()
@@ -111,10 +111,10 @@ Partial Public Class ExcelController
                         For lineNo = 0 To comment.Length - 1
                             line &= comment(lineNo) & " "
                         Next
-                        ExcelOCX.SingleLineTextToExcel(line, usedColum, Excel_OCX.ColType.comment)
+                        ExcelOCX.SingleLineTextToExcel(line, usedColum, Excel_OCX.ColType.xlo_E)
                     End If
                     '===============Frequency==============
-                    ExcelOCX.SingleLineTextToExcel(frequency & "/" & time, usedColum, ColType.frequency)
+                    ExcelOCX.SingleLineTextToExcel(frequency & "/" & time, usedColum, ColType.xlo_F)
                     '===================Physical==================
                     If s.Item(j).isphysical Then
                         For k = 0 To s.Item(j).getNumberOfBodyparts - 1 'Bodyparts
@@ -122,8 +122,8 @@ Partial Public Class ExcelController
                             painCount = s.Item(j).getBodypartPainAt(k)
                             ' Each body part takes two columns, name then pain. For example, k = 2
                             ' writes to data + 4 and data + 5.
-                            ExcelOCX.SingleLineTextToExcel(bodyparts, usedColum, Excel_OCX.ColType.data + 2 * k)
-                            ExcelOCX.SingleLineTextToExcel(painCount, usedColum, Excel_OCX.ColType.data + 1 + 2 * k)
+                            ExcelOCX.SingleLineTextToExcel(bodyparts, usedColum, Excel_OCX.ColType.xlo_G + 2 * k)
+                            ExcelOCX.SingleLineTextToExcel(painCount, usedColum, Excel_OCX.ColType.xlo_G + 1 + 2 * k)
                         Next
                         '================Psycological===================
                     Else
@@ -150,7 +150,7 @@ Partial Public Class ExcelController
                                 ' ArrayList.Contains uses Equals, so only Integer answers will
                                 ' match.
                                 If complaints.Contains(complaintNo) Then
-                                    ExcelOCX.SingleLineTextToExcel(complaint, usedColum, Excel_OCX.ColType.data + lineNo)
+                                    ExcelOCX.SingleLineTextToExcel(complaint, usedColum, Excel_OCX.ColType.xlo_G + lineNo)
                                     lineNo = lineNo + 1
                                 End If
                                 complaintNo = complaintNo + 1
@@ -163,7 +163,7 @@ Partial Public Class ExcelController
                         If complaints.Contains(complaintNo) Then
                             Dim res As String
                             res = s.Item(j).getAnythingAlternative
-                            ExcelOCX.SingleLineTextToExcel(res, usedColum, Excel_OCX.ColType.data + lineNo)
+                            ExcelOCX.SingleLineTextToExcel(res, usedColum, Excel_OCX.ColType.xlo_G + lineNo)
                         End If
                     End If
                     usedColum = usedColum + 1

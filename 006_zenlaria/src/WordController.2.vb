@@ -43,10 +43,10 @@ Partial Public Class WordController
             insertEmptyLines(3, 12)
 
             WordOCX.TextToWord(Text_.savedSituations, True, "Times New Roman", 24, 0, _
-            Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-            Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+            Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
 
             insertEmptyLines(2, 12)
 
@@ -65,94 +65,94 @@ Partial Public Class WordController
 
 
             WordOCX.TextToWord(Text_.subject, True, "Times New Roman", 12, 0, _
-            Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-            Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
-            WordOCX.TextToWord(info.getPerson(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+            Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(info.getPerson(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
 
-            WordOCX.TextToWord(Text_.age, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
-            WordOCX.TextToWord(info.getAge(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(Text_.age, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(info.getAge(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
 
-            WordOCX.TextToWord(Text_.placeOfWork, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
-            WordOCX.TextToWord(info.getPlace(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(Text_.placeOfWork, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(info.getPlace(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.typeOfWork, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
-            WordOCX.TextToWord(info.getWork(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(Text_.typeOfWork, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(info.getWork(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.date_, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
-            WordOCX.TextToWord(info.getDate().ToShortDateString(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(Text_.date_, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(info.getDate().ToShortDateString(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.background, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
-            WordOCX.TextToWord(info.getComment(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(Text_.background, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(info.getComment(), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.numberOfSituations, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(Text_.numberOfSituations, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             ' The count line reads, for example, "5 (3 fysiska + 2 psykiska)". These words are
             ' fixed here and are not taken from Text_.
-            WordOCX.TextToWord(sitInfo.getNumberOfSits().ToString() + " (" + sitInfo.getNumberOfPhysSits().ToString() + " fysiska + " + sitInfo.getNumberOfPsySits().ToString() + " psykiska)", False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(sitInfo.getNumberOfSits().ToString() + " (" + sitInfo.getNumberOfPhysSits().ToString() + " fysiska + " + sitInfo.getNumberOfPsySits().ToString() + " psykiska)", False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
 
             insertEmptyLines(2, 12)
 
-            WordOCX.TextToWord(Text_.aboutMethod, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(Text_.aboutMethod, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             ' The conclusion starts on its own page, and the situations start on the page after
             ' it.
             WordOCX.InsertPageBreak()
-            WordOCX.TextToWord(Text_.conclusion, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-           Word_OCX.ColorType.wdBlack, False, False, _
-            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+            WordOCX.TextToWord(Text_.conclusion, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+           Word_OCX.ColorType.wdoColorBlack, False, False, _
+            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+            Word_OCX.InsertionPointType.wdoEndofDoc)
             ' Each conclusion entry becomes its own paragraph. An empty array leaves only the
             ' heading.
             Dim conclusion As String() = sitInfo.getConclusion()
             For i As Integer = 0 To conclusion.Length - 1
-                WordOCX.TextToWord(conclusion(i), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                Word_OCX.ColorType.wdBlack, False, False, _
-                                 Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                 Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                WordOCX.TextToWord(conclusion(i), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                 Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                 Word_OCX.InsertionPointType.wdoEndofDoc)
 
             Next
             WordOCX.InsertPageBreak()
@@ -189,40 +189,40 @@ Partial Public Class WordController
                 End If
 
 
-                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                            Word_OCX.ColorType.wdBlack, False, False, _
-                                             Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                             Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                            Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                             Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                             Word_OCX.InsertionPointType.wdoEndofDoc)
 
 
-                WordOCX.TextToWord(sits(i).getname(), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                               Word_OCX.ColorType.wdBlack, False, False, _
-                                Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                WordOCX.TextToWord(sits(i).getname(), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                               Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                Word_OCX.InsertionPointType.wdoEndofDoc)
 
 
-                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                              Word_OCX.ColorType.wdBlack, False, False, _
-                               Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                               Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                              Word_OCX.ColorType.wdoColorBlack, False, False, _
+                               Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                               Word_OCX.InsertionPointType.wdoEndofDoc)
 
-                WordOCX.TextToWord(sits(i).getNumberOfTimes() + "/" + sits(i).gettimeunit(), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                              Word_OCX.ColorType.wdBlack, False, False, _
-                               Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                               Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                WordOCX.TextToWord(sits(i).getNumberOfTimes() + "/" + sits(i).gettimeunit(), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                              Word_OCX.ColorType.wdoColorBlack, False, False, _
+                               Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                               Word_OCX.InsertionPointType.wdoEndofDoc)
 
                 Dim numberOfLines As Integer = 0
 
                 If physic Then
-                    WordOCX.TextToWord(Text_.bodyRegions, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                              Word_OCX.ColorType.wdBlack, False, False, _
-                                               Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                               Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                    WordOCX.TextToWord(Text_.bodyRegions, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                              Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                               Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                               Word_OCX.InsertionPointType.wdoEndofDoc)
                 Else
-                    WordOCX.TextToWord(Text_.answers, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                           Word_OCX.ColorType.wdBlack, False, False, _
-                                            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                    WordOCX.TextToWord(Text_.answers, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                           Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                            Word_OCX.InsertionPointType.wdoEndofDoc)
 
                 End If
 
@@ -270,10 +270,10 @@ Partial Public Class WordController
 
 
                         ' Each region is printed with its pain value in parentheses after it.
-                        WordOCX.TextToWord(bp & " (" & sits(i).getBodypartPainAt(j) & ")", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                           Word_OCX.ColorType.wdBlack, False, False, _
-                                            Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                            Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                        WordOCX.TextToWord(bp & " (" & sits(i).getBodypartPainAt(j) & ")", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                           Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                            Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                            Word_OCX.InsertionPointType.wdoEndofDoc)
 
 
                     Next
@@ -305,18 +305,18 @@ Partial Public Class WordController
                         ' other value is skipped without output.
                         If GlobalData.getNumberOf_(line) = 0 Then
                             ' rubriker
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                     Word_OCX.ColorType.wdBlack, False, False, _
-                                       Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                     Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                     Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                       Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                     Word_OCX.InsertionPointType.wdoEndofDoc)
                             numberOfLines += 1
                         ElseIf GlobalData.getNumberOf_(line) = 1 Then
                             'frågor
                             If sitAlternatives.Contains(lineNo) Then
-                                WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                                       Word_OCX.ColorType.wdBlack, False, False, _
-                                                      Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                                       Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                                WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                                       Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                                      Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                                       Word_OCX.InsertionPointType.wdoEndofDoc)
 
                                 numberOfLines += 1
                             End If
@@ -329,20 +329,20 @@ Partial Public Class WordController
                         ElseIf GlobalData.getNumberOf_(line) = 3 Then
                             ' default kommentarer på fystiskt precis som kommentarsknappar
                             If sitAlternatives.Contains(lineNo - 1) Then
-                                WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                    Word_OCX.ColorType.wdBlack, False, False, _
-                                      Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                    Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                                WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                    Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                      Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                    Word_OCX.InsertionPointType.wdoEndofDoc)
                                 numberOfLines += 1
                             End If
 
                         ElseIf GlobalData.getNumberOf_(line) = 4 Then
                             ' default kommentarer - svar på psykiska
                             If (sitAlternatives.Contains(100 + (lineNo - 1) * 10 + lineWihOutNo)) Then
-                                WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                                Word_OCX.ColorType.wdBlack, False, False, _
-                                                Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                                Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                                WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                                Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                                Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                                Word_OCX.InsertionPointType.wdoEndofDoc)
                                 numberOfLines += 1
                             End If
                             lineWihOutNo += 1
@@ -353,19 +353,19 @@ Partial Public Class WordController
                     ' printed indented by four spaces.
                     If (sitAlternatives.Contains(lineNo)) Then
                         Dim alt As String = sits(i).getAnythingAlternative()
-                        WordOCX.TextToWord("    " + alt, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                                              Word_OCX.ColorType.wdBlack, False, False, _
-                                                               Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                                               Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                        WordOCX.TextToWord("    " + alt, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                                              Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                                               Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                                               Word_OCX.InsertionPointType.wdoEndofDoc)
                         numberOfLines += 1
                     End If
                     answerReader.Close()
                 End If
 
-                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                                        Word_OCX.ColorType.wdBlack, False, False, _
-                                                         Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                                         Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                                        Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                                         Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                                         Word_OCX.InsertionPointType.wdoEndofDoc)
 
                 Dim exteralArray As New ArrayList()
 
@@ -392,10 +392,10 @@ Partial Public Class WordController
 
                 For k As Integer = 0 To exteralArray.Count - 1
 
-                    WordOCX.TextToWord(exteralArray(k), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, _
-                                   Word_OCX.ColorType.wdBlack, False, False, _
-                                    Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, _
-                                    Word_OCX.InsertionPointType.wdInsertionPointBoldItalic)
+                    WordOCX.TextToWord(exteralArray(k), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, _
+                                   Word_OCX.ColorType.wdoColorBlack, False, False, _
+                                    Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, _
+                                    Word_OCX.InsertionPointType.wdoEndofDoc)
 
                 Next
                 numberOfLines += exteralArray.Count

@@ -60,7 +60,7 @@ Partial Public Class WordController
             Dim mi As MovieInfo = samling.getMovieInfo()
             Dim sits As ArrayList = samling.getSits()
             insertEmptyLines(3, 12)
-            WordOCX.TextToWord(Text_.savedSituations, True, "Times New Roman", 24, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.savedSituations, True, "Times New Roman", 24, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(2, 12)
             ' InsertPicture takes a file path, so the logo is first written to disk and then
             ' inserted.
@@ -74,39 +74,39 @@ Partial Public Class WordController
                 insertEmptyLines(15, 10)
             End If
             insertEmptyLines(2, 10)
-            WordOCX.TextToWord(Text_.subject, True, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.subject, True, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
-            WordOCX.TextToWord(mi.getPerson(), False, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(mi.getPerson(), False, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.age, True, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-            WordOCX.TextToWord(mi.getAge(), False, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.age, True, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(mi.getAge(), False, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.placeOfWork, True, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-            WordOCX.TextToWord(mi.getPlace(), False, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.placeOfWork, True, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(mi.getPlace(), False, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.typeOfWork, True, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-            WordOCX.TextToWord(mi.getWork(), False, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.typeOfWork, True, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(mi.getWork(), False, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.date_, True, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-            WordOCX.TextToWord(mi.getDate().ToShortDateString(), False, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.date_, True, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(mi.getDate().ToShortDateString(), False, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.background, True, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-            WordOCX.TextToWord(mi.getComment(), False, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.background, True, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(mi.getComment(), False, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.numberOfSituations, True, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.numberOfSituations, True, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             ' Gives, for example, "5 (3 fysiska + 2 psykiska)". The words are Swedish literals,
             ' not Text_ entries.
             WordOCX.TextToWord(samling.getNumberOfSits().ToString() + " (" +
              samling.getNumberOfPhysSits().ToString() + " fysiska + " +
-            samling.getNumberOfPsySits().ToString() + " psykiska)", False, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            samling.getNumberOfPsySits().ToString() + " psykiska)", False, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(2, 12)
-            WordOCX.TextToWord(Text_.aboutMethod, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.aboutMethod, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             insertEmptyLines(2, 12)
-            WordOCX.TextToWord(Text_.conclusion, True, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+            WordOCX.TextToWord(Text_.conclusion, True, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             Dim conclusion As String() = samling.getConclusion()
             ' An empty conclusion array prints nothing under the heading.
             For i = 0 To conclusion.Length - 1
-                WordOCX.TextToWord(conclusion(i), False, "Times New Roman", 12, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                WordOCX.TextToWord(conclusion(i), False, "Times New Roman", 12, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
             Next
             ' Ends the cover page so that the first situation starts on a new page.
             WordOCX.InsertPageBreak()
@@ -146,11 +146,11 @@ Partial Public Class WordController
                 If File.Exists("/temp.bmp") Then
                     File.Delete("/temp.bmp")
                 End If
-                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-                WordOCX.TextToWord(ps(i).getname(), False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-                WordOCX.TextToWord(ps(i).getNumberOfTimes() + "/" + ps(i).gettimeunit, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-                WordOCX.TextToWord(Text_.bodyRegions, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(ps(i).getname(), False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(ps(i).getNumberOfTimes() + "/" + ps(i).gettimeunit, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(Text_.bodyRegions, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                 Dim bodyParts As Integer = ps(i).getNumberOfbodyparts()
                 ' Stored body part names are Swedish keys mapped to Text_ strings. A name that
                 ' matches no key is printed exactly as stored.
@@ -191,9 +191,9 @@ Partial Public Class WordController
                     End If
                     ' Prints the region with its pain value in parentheses, for example a region
                     ' "nacke" with pain 3 gives Text_.neck followed by " (3)".
-                    WordOCX.TextToWord(bp & " (" & ps(i).getBodypartPainAt(j) & ")", False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(bp & " (" & ps(i).getBodypartPainAt(j) & ")", False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                 Next
-                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
 
                 ' la till detta
@@ -227,13 +227,13 @@ Partial Public Class WordController
                     ' Empty comments are skipped. Under VB string comparison Nothing equals "", so
                     ' Nothing entries are skipped too.
                     If Not comm(touc) = "" Then
-                        WordOCX.TextToWord(comm(touc), False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(comm(touc), False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                     End If
 
                 Next
 
-                WordOCX.TextToWord(Text_.extendedHead1, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                WordOCX.TextToWord(Text_.extendedHead1, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 'extended situation data
                 Dim answer As Integer = CType(ps(i), PhysicalSituation).getExpertData().getExtendedAnswer(0)
@@ -247,7 +247,7 @@ Partial Public Class WordController
                     ElseIf answer = 3 Then
                         reportText = reportText + Text_.extendedA14report
                     End If
-                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 End If
                 answer = CType(ps(i), PhysicalSituation).getExpertData().getExtendedAnswer(1)
@@ -258,7 +258,7 @@ Partial Public Class WordController
                     ElseIf answer = 2 Then
                         reportText = reportText + Text_.extendedA23report
                     End If
-                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 End If
                 answer = CType(ps(i), PhysicalSituation).getExpertData().getExtendedAnswer(2)
@@ -269,7 +269,7 @@ Partial Public Class WordController
                     ElseIf answer = 2 Then
                         reportText = reportText + Text_.extendedA33report
                     End If
-                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 End If
                 ' Only answer 1 adds text for this question. Any other non-zero value prints the
@@ -280,7 +280,7 @@ Partial Public Class WordController
                     If answer = 1 Then
                         reportText = reportText + Text_.extendedA42report
                     End If
-                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                 End If
 
                 ' Answers 0 to 3 of the whole assessment come from the info object. They are
@@ -294,7 +294,7 @@ Partial Public Class WordController
                     ElseIf answer = 2 Then
                         reportText = reportText + Text_.extendedA53report
                     End If
-                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 End If
                 answer = SituationsAndInfoManager.getInstance().getInfo().getExtendedAnswer(1)
@@ -305,7 +305,7 @@ Partial Public Class WordController
                     ElseIf answer = 2 Then
                         reportText = reportText + Text_.extendedA63report
                     End If
-                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                 End If
                 answer = SituationsAndInfoManager.getInstance().getInfo().getExtendedAnswer(2)
                 If answer > 0 Then
@@ -315,7 +315,7 @@ Partial Public Class WordController
                     ElseIf answer = 2 Then
                         reportText = reportText + Text_.extendedA73report
                     End If
-                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 End If
                 answer = SituationsAndInfoManager.getInstance().getInfo().getExtendedAnswer(3)
@@ -328,10 +328,10 @@ Partial Public Class WordController
                     ElseIf answer = 3 Then
                         reportText = reportText + Text_.extendedA84report
                     End If
-                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(reportText, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                 End If
 
-                WordOCX.TextToWord(Text_.expertHead1, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                WordOCX.TextToWord(Text_.expertHead1, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 Dim ed As ExpertData
                 ed = CType(ps(i), PhysicalSituation).getExpertData()
@@ -339,77 +339,77 @@ Partial Public Class WordController
 
                 'QEC expert frågorna
                 If Not ed.getQecAnswer(0) = 0 Then
-                    WordOCX.TextToWord(Text_.backHead, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(Text_.backHead, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     If ed.getQecAnswer(0) = 1 Then
                         'ej risk
                         Dim text As String = Text_.backReportA12
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                     ElseIf ed.getQecAnswer(0) = 2 Then
                         'ganska stor risk
                         Dim text As String = Text_.backreportA13
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     End If
                 End If
                 If Not (ed.getQecAnswer(3) = 0 And ed.getQecAnswer(4) = 0) Then
-                    WordOCX.TextToWord(Text_.shoulderHead, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(Text_.shoulderHead, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     If ed.getQecAnswer(3) = 1 Then
                         'ej risk
                         Dim text As String = Text_.shoulderReportA12
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                     ElseIf ed.getQecAnswer(3) = 2 Then
                         'ganska stor risk
                         Dim text As String = Text_.shoulderReportA13
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     End If
                     If ed.getQecAnswer(4) = 1 Then
                         'ej risk
                         Dim text As String = Text_.shoulderReportA22
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                     ElseIf ed.getQecAnswer(4) = 2 Then
                         'ganska stor risk
                         Dim text As String = Text_.shoulderReportA23
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     End If
 
                 End If
 
 
                 If Not (ed.getQecAnswer(5) = 0 And ed.getQecAnswer(6) = 0) Then
-                    WordOCX.TextToWord(Text_.handHead, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(Text_.handHead, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     ' For answer 5, only value 1 has a text. Value 2 prints the hand heading with
                     ' no line for this answer.
                     If ed.getQecAnswer(5) = 1 Then
                         'ej risk
                         Dim text As String = Text_.handReportA12
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                     End If
                     If ed.getQecAnswer(6) = 1 Then
                         'ej risk
                         Dim text As String = Text_.handReportA22
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     ElseIf ed.getQecAnswer(6) = 2 Then
                         'ganska stor risk
                         Dim text As String = Text_.handReportA23
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     End If
 
                 End If
 
                 If Not ed.getQecAnswer(7) = 0 Then
-                    WordOCX.TextToWord(Text_.neckHead, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord(Text_.neckHead, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     If ed.getQecAnswer(7) = 1 Then
                         'ej risk
                         Dim text As String = Text_.neckReportA12
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                     ElseIf ed.getQecAnswer(7) = 2 Then
                         'ganska stor risk
                         Dim text As String = Text_.neckReportA13
-                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(text, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     End If
                 End If
                 ' Every physical situation ends with a page break, so the psychosocial pages
@@ -431,11 +431,11 @@ Partial Public Class WordController
                     File.Delete("/temp.bmp")
                 End If
 
-                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-                WordOCX.TextToWord(ms(i).getname(), False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-                WordOCX.TextToWord(ms(i).getNumberOfTimes() + "/" + ms(i).gettimeunit, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
-                WordOCX.TextToWord(Text_.answers, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(ms(i).getname(), False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(ms(i).getNumberOfTimes() + "/" + ms(i).gettimeunit, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(Text_.answers, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 Dim countAnswers As Integer = 0
                 Dim ansList As ArrayList = ms(i).getAnswers()
@@ -467,7 +467,7 @@ Partial Public Class WordController
                     ' Any other value is neither printed nor counted.
                     If GlobalData.getNumberOf_(row) = 0 Then
 
-                        WordOCX.TextToWord(row, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(row, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                         countAnswers = countAnswers + 1
                     ElseIf GlobalData.getNumberOf_(row) = 1 Then
@@ -476,7 +476,7 @@ Partial Public Class WordController
                         ' ArrayList.Contains compares with Equals, so answers must be stored as
                         ' boxed Integer to match.
                         If ansList.Contains(question) Then
-                            WordOCX.TextToWord(row, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                            WordOCX.TextToWord(row, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                             countAnswers = countAnswers + 1
                         End If
@@ -488,7 +488,7 @@ Partial Public Class WordController
                     ElseIf GlobalData.getNumberOf_(row) = 3 Then
 
                         If ansList.Contains(question - 1) Then
-                            WordOCX.TextToWord(row, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                            WordOCX.TextToWord(row, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                             countAnswers = countAnswers + 1
                         End If
@@ -500,7 +500,7 @@ Partial Public Class WordController
                         ' question has at most 10 sub-rows.
                         If ansList.Contains(100 + (question - 1) * 10 + stateRow) Then
 
-                            WordOCX.TextToWord(row, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                            WordOCX.TextToWord(row, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                             countAnswers = countAnswers + 1
                         End If
@@ -516,13 +516,13 @@ Partial Public Class WordController
                 If ansList.Contains(question) Then
 
                     any = ms(i).getAnythingAlternative()
-                    WordOCX.TextToWord("    " + any, False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                    WordOCX.TextToWord("    " + any, False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                     countAnswers = countAnswers + 1
                 End If
                 ' The reader is closed only after the last row and the "anything" check.
                 reader.Close()
 
-                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                 ' laa till detta
                 Dim comm As ArrayList = New ArrayList()
@@ -559,7 +559,7 @@ Partial Public Class WordController
                 For touc = 0 To comm.Count - 1
 
                     If Not comm(touc) = "" Then
-                        WordOCX.TextToWord(comm(touc), False, "Times New Roman", 10, 0, ParagraphAlignType.paragraphAlignCenter, ColorType.ColorBlack, False, False, AnimationType.AnimationNone, False, False, False, False, InsertionPointType.InsertionPointTypeAt)
+                        WordOCX.TextToWord(comm(touc), False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
                         tomt = tomt + 1
                     End If

@@ -79,7 +79,7 @@ Partial Public Class WordController
             ' The blank lines before and after the title and logo set the cover layout. Their
             ' count and size also decide how far down the subject block starts.
             insertEmptyLines(3, 12)
-            WordOCX.TextToWord(Text_.savedSituations, True, "Times New Roman", 24, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.savedSituations, True, "Times New Roman", 24, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(2, 12)
 
 
@@ -105,43 +105,43 @@ Partial Public Class WordController
             insertEmptyLines(2, 10)
 
 
-            WordOCX.TextToWord(Text_.subject, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-            WordOCX.TextToWord(movieInfo.getPerson, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.subject, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(movieInfo.getPerson, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.age, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-            WordOCX.TextToWord(movieInfo.getAge, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.age, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(movieInfo.getAge, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.placeOfWork, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-            WordOCX.TextToWord(movieInfo.getPlace, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.placeOfWork, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(movieInfo.getPlace, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.typeOfWork, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-            WordOCX.TextToWord(movieInfo.getWork, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.typeOfWork, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(movieInfo.getWork, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.date_, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.date_, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             ' The date uses ToShortDateString, so its format follows the current culture of the
             ' running thread.
-            WordOCX.TextToWord(movieInfo.getDate.ToShortDateString, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(movieInfo.getDate.ToShortDateString, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.background, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-            WordOCX.TextToWord(movieInfo.getComment, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.background, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+            WordOCX.TextToWord(movieInfo.getComment, False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             insertEmptyLines(1, 12)
-            WordOCX.TextToWord(Text_.numberOfSituations, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.numberOfSituations, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             ' Prints the total followed by its physical and psychological split, for example "5 (3
             ' fysiska + 2 psykiska)".
-            WordOCX.TextToWord(info.getNumberOfSits.ToString + " (" + info.getNumberOfPhysSits.ToString + " fysiska + " + info.getNumberOfPsySits.ToString + " psykiska)", False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(info.getNumberOfSits.ToString + " (" + info.getNumberOfPhysSits.ToString + " fysiska + " + info.getNumberOfPsySits.ToString + " psykiska)", False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
             insertEmptyLines(2, 12)
-            WordOCX.TextToWord(Text_.aboutMethod, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.aboutMethod, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
             ' The cover always ends with a page break, so the conclusion starts on page two.
             WordOCX.InsertPageBreak()
             ' ---------- conclusion
-            WordOCX.TextToWord(Text_.conclusion, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+            WordOCX.TextToWord(Text_.conclusion, True, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
             ' Each conclusion line is written with its own call. An empty array writes only the
             ' heading; Nothing would raise a NullReferenceException on Length.
             Dim conclusionLines() As String = info.getConclusion
             For aLine = 0 To conclusionLines.Length - 1
-                WordOCX.TextToWord(conclusionLines(aLine), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord(conclusionLines(aLine), False, "Times New Roman", 12, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
             Next
             ' The conclusion always gets a page of its own, whether or not the AFS section
@@ -156,50 +156,50 @@ Partial Public Class WordController
             info.getAfsAnswer(3) = 0 Then
 
             Else
-                WordOCX.TextToWord("Gult och rött enligt AFS 1998:1 som gäller hela arbetsskiftet", True, "Times New Roman", 14, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord("Gult och rött enligt AFS 1998:1 som gäller hela arbetsskiftet", True, "Times New Roman", 14, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                 insertEmptyLines(1, 14)
                 ' Region ratings use 0 for none, 1 for yellow (Gult) and 2 for red (Rött). Any
                 ' other nonzero value prints the region heading with no rating text under it.
                 If info.getAfsAnswer(0) <> 0 Then
-                    WordOCX.TextToWord("Nacke", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Nacke", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If info.getAfsAnswer(0) = 1 Then
                         ' For the neck, both branches on index 4 write identical lines. Index 4
                         ' changes the output only for the back, arm and leg sections.
                         If info.getAfsAnswer(4) = 0 Then
 
                             line = "Gult: Något av nedanstående förekommer periodvis under arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             ' Neck items for yellow come from indices 24 to 27 and for red (below)
                             ' from 20 to 23. An item prints only when its value is exactly 1.
                             If info.getAfsAnswer(24) = 1 Then
-                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(25) = 1 Then
-                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(26) = 1 Then
-                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(27) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         Else
                             line = "Gult: Något av nedanstående förekommer periodvis under arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(24) = 1 Then
-                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(25) = 1 Then
-                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(26) = 1 Then
-                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
 
                             If info.getAfsAnswer(27) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         End If
 
@@ -207,36 +207,36 @@ Partial Public Class WordController
 
                         If info.getAfsAnswer(4) = 0 Then
                             line = "Rött: Något av nedanstående förekommer under en väsentlig del av arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(20) = 1 Then
-                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(21) = 1 Then
-                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(22) = 1 Then
-                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(23) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         Else
                             line = "Rött: Något av nedanstående förekommer under en väsentlig del av arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(20) = 1 Then
-                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(21) = 1 Then
-                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(22) = 1 Then
-                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
 
                             If info.getAfsAnswer(23) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         End If
 
@@ -244,43 +244,43 @@ Partial Public Class WordController
                     End If
                 End If
                 If info.getAfsAnswer(1) <> 0 Then
-                    WordOCX.TextToWord("Rygg", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Rygg", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If info.getAfsAnswer(1) = 1 Then
 
                         If info.getAfsAnswer(4) = 0 Then
                             line = "Gult: Något av nedanstående förekommer periodvis under arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             ' Back items for yellow come from indices 33 to 36 and for red from 28
                             ' to 31, with index 32 adding a red-only line.
                             If info.getAfsAnswer(33) = 1 Then
-                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(34) = 1 Then
-                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(35) = 1 Then
-                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(36) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         Else
                             line = "Gult: Något av nedanstående förekommer periodvis under arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(33) = 1 Then
-                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(34) = 1 Then
-                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(35) = 1 Then
-                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
 
                             If info.getAfsAnswer(36) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         End If
 
@@ -288,41 +288,41 @@ Partial Public Class WordController
                         If info.getAfsAnswer(4) = 0 Then
 
                             line = "Rött: Något av nedanstående förekommer under en väsentlig del av arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(28) = 1 Then
-                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(29) = 1 Then
-                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(30) = 1 Then
-                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(31) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         Else
                             line = "Rött: Något av nedanstående förekommer under en väsentlig del av arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(28) = 1 Then
-                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Framåt/bakåtböjd utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(29) = 1 Then
-                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Vriden utan rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(30) = 1 Then
-                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Samtidigt framåt/bakåtböjd och vriden.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(31) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             ' The missing-back-support line exists only in the red branch with
                             ' index 4 nonzero. The same index 32 set under index 4 = 0 prints
                             ' nothing.
                             If info.getAfsAnswer(32) = 1 Then
-                                WordOCX.TextToWord("-Stöd för ryggen saknas.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Stöd för ryggen saknas.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         End If
 
@@ -331,36 +331,36 @@ Partial Public Class WordController
                 ' Regions are written in the order neck (0), back (1), shoulder/arm (3), legs (2).
                 ' Index 3 comes before index 2, so reordering by index would change the report.
                 If info.getAfsAnswer(3) <> 0 Then
-                    WordOCX.TextToWord("Axel/arm", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Axel/arm", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If info.getAfsAnswer(3) = 1 Then
 
                         If info.getAfsAnswer(4) = 0 Then
                             line = "Gult: Något av nedanstående förekommer periodvis under arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             ' Arm items for yellow come from indices 48 to 50 and for red from 45
                             ' to 47.
                             If info.getAfsAnswer(48) = 1 Then
-                                WordOCX.TextToWord("-Handen i eller över axelhöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen i eller över axelhöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(49) = 1 Then
-                                WordOCX.TextToWord("-Handen i eller under knähöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen i eller under knähöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(50) = 1 Then
-                                WordOCX.TextToWord("-Handen utanför 3/4 armavstånd från kroppen.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen utanför 3/4 armavstånd från kroppen.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         Else
                             line = "Gult: Något av nedanstående förekommer periodvis under arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(48) = 1 Then
-                                WordOCX.TextToWord("-Handen i eller över axelhöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen i eller över axelhöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             ' With index 4 nonzero, the arm section prints only two items. The
                             ' second reads index 49 (or 46 for red) with a different text than the
                             ' index 4 = 0 branch. Index 50 (or 47) is not printed here.
                             If info.getAfsAnswer(49) = 1 Then
-                                WordOCX.TextToWord("-Handen utanför underarmsavstånd utan avlastning.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen utanför underarmsavstånd utan avlastning.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
 
                         End If
@@ -369,26 +369,26 @@ Partial Public Class WordController
                         If info.getAfsAnswer(4) = 0 Then
 
                             line = "Rött: Något av nedanstående förekommer under en väsentlig del av arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(45) = 1 Then
-                                WordOCX.TextToWord("-Handen i eller över axelhöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen i eller över axelhöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(46) = 1 Then
-                                WordOCX.TextToWord("-Handen i eller under knähöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen i eller under knähöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(47) = 1 Then
-                                WordOCX.TextToWord("-Handen utanför 3/4 armavstånd från kroppen.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen utanför 3/4 armavstånd från kroppen.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         Else
                             line = "Rött: Något av nedanstående förekommer under en väsentlig del av arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(45) = 1 Then
-                                WordOCX.TextToWord("-Handen i eller över axelhöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen i eller över axelhöjd.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(46) = 1 Then
-                                WordOCX.TextToWord("-Handen utanför underarmsavstånd utan avlastning.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Handen utanför underarmsavstånd utan avlastning.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
 
                         End If
@@ -396,37 +396,37 @@ Partial Public Class WordController
                     End If
                 End If
                 If info.getAfsAnswer(2) <> 0 Then
-                    WordOCX.TextToWord("Ben", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Ben", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If info.getAfsAnswer(2) = 1 Then
 
                         If info.getAfsAnswer(4) = 0 Then
                             line = "Gult: Något av nedanstående förekommer periodvis under arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             ' Leg items for yellow come from indices 41 to 44 and for red from 37
                             ' to 40. With index 4 = 0 only the first two of each range are read,
                             ' with texts that differ from the index 4 nonzero branch.
                             If info.getAfsAnswer(41) = 1 Then
-                                WordOCX.TextToWord("-Otillräcklig plats för ben och fötter.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Otillräcklig plats för ben och fötter.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(42) = 1 Then
-                                WordOCX.TextToWord("-Ben- eller fotmanövrerat pedalarbete.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Ben- eller fotmanövrerat pedalarbete.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         Else
                             line = "Gult: Något av nedanstående förekommer periodvis under arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(41) = 1 Then
-                                WordOCX.TextToWord("-Otillräcklig plats för benen.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Otillräcklig plats för benen.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(42) = 1 Then
-                                WordOCX.TextToWord("-Inget stöd för fötterna.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Inget stöd för fötterna.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(43) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(44) = 1 Then
-                                WordOCX.TextToWord("-Benmanövrerat pedalarbete.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Benmanövrerat pedalarbete.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         End If
 
@@ -434,29 +434,29 @@ Partial Public Class WordController
                         If info.getAfsAnswer(4) = 0 Then
 
                             line = "Rött: Något av nedanstående förekommer under en väsentlig del av arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(37) = 1 Then
-                                WordOCX.TextToWord("-Otillräcklig plats för ben och fötter.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Otillräcklig plats för ben och fötter.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(38) = 1 Then
-                                WordOCX.TextToWord("-Ben- eller fotmanövrerat pedalarbete.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Ben- eller fotmanövrerat pedalarbete.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         Else
                             line = "Rött: Något av nedanstående förekommer under en väsentlig del av arbetsskiftet:"
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                             If info.getAfsAnswer(37) = 1 Then
-                                WordOCX.TextToWord("-Otillräcklig plats för benen.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Otillräcklig plats för benen.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(38) = 1 Then
-                                WordOCX.TextToWord("-Inget stöd för fötterna.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Inget stöd för fötterna.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(39) = 1 Then
-                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Kraftigt inskränkt rörelsefrihet.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                             If info.getAfsAnswer(40) = 1 Then
-                                WordOCX.TextToWord("-Benmanövrerat pedalarbete.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord("-Benmanövrerat pedalarbete.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                             End If
                         End If
                     End If
@@ -468,41 +468,41 @@ Partial Public Class WordController
                 info.getAfsAnswer(6) <> 0 Or _
                 info.getAfsAnswer(7) <> 0 Then
 
-                    WordOCX.TextToWord("Ensidigt arbete", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Ensidigt arbete", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
 
                     If info.getAfsAnswer(5) = 1 Then
                         line = "Gult: Arbetscykeln upprepas flera gånger i minuten under minst en timme av arbetsskiftet eller många gånger i timmen under minst halva arbetsskiftet."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf info.getAfsAnswer(5) = 2 Then
                         line = "Rött: Arbetscykeln upprepas flera gånger i minuten under minst halva arbetsskiftet."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If info.getAfsAnswer(6) = 1 Then
                         line = "Gult: Begränsade möjligheter att ändra arbetsställningar och -rörelser."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf info.getAfsAnswer(6) = 2 Then
                         line = "Rött: Låsta eller obekväma arbetsställningar och -rörelser."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If info.getAfsAnswer(7) = 1 Then
                         line = "Gult: Arbetstagaren utför flera uppgifter i en produktionsprocess. Arbetsväxling kan förekomma. Upplärning för flera områden."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf info.getAfsAnswer(7) = 2 Then
                         line = "Rött: Arbetstagaren utför en isolerad arbetsuppgift i en produktionsprocess. Kort upplärning."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                 End If
 
                 ' Index 8 rates control over the work on the same 0/1/2 scale.
                 If info.getAfsAnswer(8) <> 0 Then
-                    WordOCX.TextToWord("Handlingsutrymme", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Handlingsutrymme", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If info.getAfsAnswer(8) = 1 Then
                         line = "Gult: Arbetet är delvis styrt av annat eller andra. Begränsade möjligheter att påverka hur arbetsuppgiften utförs."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf info.getAfsAnswer(8) = 2 Then
                         line = "Rött: Arbetet är helt styrt av annat eller andra."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                 End If
                 ' The page break sits inside the Else, so when no region is rated, the situations
@@ -546,14 +546,14 @@ Partial Public Class WordController
                 If System.IO.File.Exists("/temp.bmp") Then
                     System.IO.File.Delete("/temp.bmp")
                 End If
-                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-                WordOCX.TextToWord(physSits(sit).getname, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(physSits(sit).getname, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
-                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-                WordOCX.TextToWord(physSits(sit).getNumberOfTimes() + "/" + physSits(sit).gettimeunit(), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(physSits(sit).getNumberOfTimes() + "/" + physSits(sit).gettimeunit(), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
 
-                WordOCX.TextToWord(Text_.bodyRegions, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord(Text_.bodyRegions, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                 Dim bodyParts As Integer = physSits(sit).getNumberOfbodyparts()
                 For cou = 0 To bodyParts - 1
@@ -597,9 +597,9 @@ Partial Public Class WordController
                     End If
                     ' Each body part is written as its name followed by its pain value in
                     ' parentheses.
-                    WordOCX.TextToWord(boName & " (" & physSits(sit).getBodypartPainAt(cou) & ")", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord(boName & " (" & physSits(sit).getBodypartPainAt(cou) & ")", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                 Next
-                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                 Dim coment As New ArrayList()
                 ' Any exception while collecting comments, such as getComment returning Nothing,
@@ -625,11 +625,11 @@ Partial Public Class WordController
                 ' Empty comment lines are skipped so blank entries do not add empty paragraphs.
                 For in2 = 0 To coment.Count - 1
                     If coment(in2) <> "" Then
-                        WordOCX.TextToWord(coment(in2), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(coment(in2), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                 Next in2
 
-                WordOCX.TextToWord("Bedömningar enligt AFS 1998:1 (gult och rött)", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord("Bedömningar enligt AFS 1998:1 (gult och rött)", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
 
                 ' The cast throws InvalidCastException unless every item that reports isPhysical
@@ -644,7 +644,7 @@ Partial Public Class WordController
                    (expDat.getAfsAnswer(1) = 0 And expDat.getAfsAnswer(2) > 1) Or _
                    (expDat.getAfsAnswer(1) = 1 And expDat.getAfsAnswer(2) > 0) Then
 
-                    WordOCX.TextToWord("Lyft", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Lyft", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                     ' Index 1 selects the reach table and index 2 the weight class. The same
                     ' weight class is judged more harshly at longer reach. Class 3 (15-25 kg) is
@@ -653,74 +653,74 @@ Partial Public Class WordController
                     If expDat.getAfsAnswer(1) = 0 Then
                         If expDat.getAfsAnswer(2) = 2 Then
                             line = "Gult: Inom underarmsavstånd och bördans vikt på 7-15 kg."
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         ElseIf expDat.getAfsAnswer(2) = 3 Then
                             line = "Gult: Inom underarmsavstånd och bördans vikt på 15-25 kg."
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         ElseIf expDat.getAfsAnswer(2) = 4 Then
                             line = "Rött: Inom underarmsavstånd och bördans vikt på >25 kg."
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         End If
                     Else
                         If expDat.getAfsAnswer(2) = 1 Then
                             line = "Gult: Inom trekvarts armavstånd och bördans vikt på 3-7 kg."
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         ElseIf expDat.getAfsAnswer(2) = 2 Then
                             line = "Gult: Inom trekvarts armavstånd och bördans vikt på 7-15 kg."
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         ElseIf expDat.getAfsAnswer(2) = 3 Then
                             line = "Rött: Inom trekvarts armavstånd och bördans vikt på 15-25 kg."
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         ElseIf expDat.getAfsAnswer(2) = 4 Then
                             line = "Rött: Inom trekvarts armavstånd och bördans vikt på >25 kg."
-                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                            WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         End If
                     End If
                     ' Index 3 rates one-handed lifting on its own scale and prints after the
                     ' two-handed line, independent of index 1 and 2.
                     If expDat.getAfsAnswer(3) = 1 Then
                         line = "Gult: Enhandslyft på 2-5 kg."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(3) = 2 Then
                         line = "Rött: Enhandslyft på >5 kg eller >0,5 kg överhandsgrepp."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                 End If
                 ' Indices 4 and 5 carry one pair of push/pull force ratings and indices 28 and 29
                 ' another pair with lower limits. Only 4 and 5 open the block. A situation with
                 ' only 28 or 29 nonzero gets no "Skjuta/dra" heading and none of those lines.
                 If expDat.getAfsAnswer(4) <> 0 Or expDat.getAfsAnswer(5) <> 0 Then
-                    WordOCX.TextToWord("Skjuta/dra", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Skjuta/dra", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If expDat.getAfsAnswer(4) = 1 Then
                         line = "Gult: Kraften vid igångsättandet är 150-300 N."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(4) = 2 Then
                         line = "Rött: Kraften vid igångsättandet är >300 N."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If expDat.getAfsAnswer(5) = 1 Then
                         line = "Gult: Den kontinuerliga kraften är 100-200 N."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(5) = 2 Then
                         line = "Rött: Den kontinuerliga kraften är >200 N."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     ' Indices 28 and 29 use lower newton limits than 4 and 5: 100/200 N against
                     ' 150/300 N for starting force, and 75/150 N against 100/200 N for continuous
                     ' force. They print in the same block, after the 4/5 lines.
                     If expDat.getAfsAnswer(28) = 1 Then
                         line = "Gult: Kraften vid igångsättandet är 100-200 N."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(28) = 2 Then
                         line = "Rött: Kraften vid igångsättandet är >200 N."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If expDat.getAfsAnswer(29) = 1 Then
                         line = "Gult: Den kontinuerliga kraften är 75-150 N."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(29) = 2 Then
                         line = "Rött: Den kontinuerliga kraften är >150 N."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                 End If
                 ' In the per-situation ExpertData, repetitive work is held in indices 7 to 9 and
@@ -730,41 +730,41 @@ Partial Public Class WordController
                 expDat.getAfsAnswer(8) <> 0 Or _
                 expDat.getAfsAnswer(9) <> 0 Then
 
-                    WordOCX.TextToWord("Ensidigt arbete", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Ensidigt arbete", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
 
                     If expDat.getAfsAnswer(7) = 1 Then
                         line = "Gult: Arbetscykeln upprepas flera gånger i minuten under minst en timme av arbetsskiftet eller många gånger i timmen under minst halva arbetsskiftet."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(7) = 2 Then
                         line = "Rött: Arbetscykeln upprepas flera gånger i minuten under minst halva arbetsskiftet."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
 
                     If expDat.getAfsAnswer(8) = 1 Then
                         line = "Gult: Begränsade möjligheter att ändra arbetsställningar och -rörelser."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(8) = 2 Then
                         line = "Rött: Låsta eller obekväma arbetsställningar och -rörelser."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
 
                     If expDat.getAfsAnswer(9) = 1 Then
                         line = "Gult: Arbetstagaren utför flera uppgifter i en produktionsprocess. Arbetsväxling kan förekomma. Upplärning för flera områden."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(9) = 2 Then
                         line = "Rött: Arbetstagaren utför en isolerad arbetsuppgift i en produktionsprocess. Kort upplärning."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                 End If
                 If expDat.getAfsAnswer(6) <> 0 Then
-                    WordOCX.TextToWord("Handlingsutrymme", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Handlingsutrymme", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If expDat.getAfsAnswer(6) = 1 Then
                         line = "Gult: Arbetet är delvis styrt av annat eller andra. Begränsade möjligheter att påverka hur arbetsuppgiften utförs."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(6) = 2 Then
                         line = "Rött: Arbetet är helt styrt av annat eller andra."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                     End If
                 End If
@@ -781,37 +781,37 @@ Partial Public Class WordController
                 expDat.getAfsAnswer(20) <> 0 Or _
                 expDat.getAfsAnswer(21) <> 0 Then
 
-                    WordOCX.TextToWord("Förvärrande faktorer", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("Förvärrande faktorer", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If expDat.getAfsAnswer(14) = 1 Then
                         line = "Hantering förekommer " + expDat.getQuestion1Text + "."
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If expDat.getAfsAnswer(15) = 1 Then
 
-                        WordOCX.TextToWord("Bördan är svår att greppa.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord("Bördan är svår att greppa.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If expDat.getAfsAnswer(16) = 1 Then
 
-                        WordOCX.TextToWord("Lyftet kräver precision.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord("Lyftet kräver precision.", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If expDat.getAfsAnswer(17) = 1 Then
 
-                        WordOCX.TextToWord("Underlaget är " + expDat.getQuestion4Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord("Underlaget är " + expDat.getQuestion4Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If expDat.getAfsAnswer(18) = 1 Then
-                        WordOCX.TextToWord("Det finns " + expDat.getQuestion5Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord("Det finns " + expDat.getQuestion5Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                     End If
                     If expDat.getAfsAnswer(19) = 1 Then
 
-                        WordOCX.TextToWord("Arbetet innebär " + expDat.getQuestion6Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord("Arbetet innebär " + expDat.getQuestion6Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If expDat.getAfsAnswer(20) = 1 Then
-                        WordOCX.TextToWord("Arbetet innebär " + expDat.getQuestion7Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord("Arbetet innebär " + expDat.getQuestion7Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                     End If
                     If expDat.getAfsAnswer(21) = 1 Then
-                        WordOCX.TextToWord("Situationen påverkas av " + expDat.getQuestion8Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord("Situationen påverkas av " + expDat.getQuestion8Text + ".", False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                     End If
 
@@ -839,13 +839,13 @@ Partial Public Class WordController
                 If System.IO.File.Exists("/temp.bmp") Then
                     System.IO.File.Delete("/temp.bmp")
                 End If
-                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-                WordOCX.TextToWord(psySits(sit).getname, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
-                WordOCX.TextToWord(psySits(sit).getNumberOfTimes() + "/" + psySits(sit).gettimeunit(), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(psySits(sit).getname, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(Text_.frequency, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
+                WordOCX.TextToWord(psySits(sit).getNumberOfTimes() + "/" + psySits(sit).gettimeunit(), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
 
-                WordOCX.TextToWord(Text_.answers, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord(Text_.answers, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                 ' struk counts the lines written for the current psychological situation. It
                 ' covers printed questionnaire lines, the free-text answer, extra wrapped lines of
@@ -889,7 +889,7 @@ Partial Public Class WordController
                     ' whatever was answered. They count toward struk but advance neither the
                     ' question index nor the sub-line counter.
                     If GlobalData.getNumberOf_(line) = 0 Then
-                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         struk = struk + 1
                         Continue Do
                     Else
@@ -904,7 +904,7 @@ Partial Public Class WordController
                             ' values; a Long, Short or String with the same number does not match
                             ' and the line is silently left out.
                             If (workMoments.Contains(in2)) Then
-                                WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                                 struk = struk + 1
                             End If
                             in2 = in2 + 1
@@ -916,7 +916,7 @@ Partial Public Class WordController
                             ' list of question indices would not hold.
                             If GlobalData.getNumberOf_(line) = 3 Then
                                 If (workMoments.Contains(in2 - 1)) Then
-                                    WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                    WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                                     struk = struk + 1
                                 End If
                             Else
@@ -938,7 +938,7 @@ Partial Public Class WordController
                                     ' question 2 would produce 130, the same key as the first
                                     ' sub-line under question 3.
                                     If (workMoments.Contains(100 + ((in2 - 1) * 10) + chEn)) Then
-                                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                                        WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                                         struk = struk + 1
                                     End If
                                     chEn = chEn + 1
@@ -954,14 +954,14 @@ Partial Public Class WordController
                 ' loop below, which reuses in2 as its counter.
                 If workMoments.Contains(in2) Then
                     Dim ans As String = psySits(sit).getAnythingAlternative()
-                    WordOCX.TextToWord("    " + ans, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                    WordOCX.TextToWord("    " + ans, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     struk = struk + 1
                 End If
                 sr.Close()
 
 
 
-                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                WordOCX.TextToWord(Text_.comment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 
                 Dim coment As New ArrayList()
                 ' Same collection as for physical situations. Here the 120-character overflow also
@@ -989,7 +989,7 @@ Partial Public Class WordController
                     ' Only non-empty comments are written. en is increased for each one, and struk
                     ' then takes in its value.
                     If coment(in2) <> "" Then
-                        WordOCX.TextToWord(coment(in2), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdAlignParagraphLeft, Word_OCX.ColorType.wdColorBlack, False, False, Word_OCX.AnimationType.wdAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdEnd)
+                        WordOCX.TextToWord(coment(in2), False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                         en = en + 1
                     End If
                 Next
