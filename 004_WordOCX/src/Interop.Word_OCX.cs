@@ -26,11 +26,11 @@ namespace Word_OCX {
         /// Invoked by the component when the current field changes. With no subscriber the call is
         /// a no-op, so an event raised before anyone subscribes is simply dropped.
         /// </summary>
-        public void CurrentField(ref string a) {
+        public void CurrentField(ref string strCurrentField) {
             if ((this.m_CurrentFieldDelegate != null)) {
                 // The string is passed by reference, so a handler may overwrite it and the
                 // component receives the new value after the call returns.
-                this.m_CurrentFieldDelegate(ref a);
+                this.m_CurrentFieldDelegate(ref strCurrentField);
             }
         }
         
@@ -38,9 +38,9 @@ namespace Word_OCX {
         /// Same forwarding rule as CurrentField: with no delegate set nothing happens, and a
         /// handler may change the column number through the ref argument.
         /// </summary>
-        public void CurrentColumn(ref int a) {
+        public void CurrentColumn(ref int lngCurrentColumn) {
             if ((this.m_CurrentColumnDelegate != null)) {
-                this.m_CurrentColumnDelegate(ref a);
+                this.m_CurrentColumnDelegate(ref lngCurrentColumn);
             }
         }
         
@@ -48,9 +48,9 @@ namespace Word_OCX {
         /// Same forwarding rule for the current row; the ref int lets a handler hand a changed row
         /// number back to the component.
         /// </summary>
-        public void CurrentRow(ref int a) {
+        public void CurrentRow(ref int lngCurrentRow) {
             if ((this.m_CurrentRowDelegate != null)) {
-                this.m_CurrentRowDelegate(ref a);
+                this.m_CurrentRowDelegate(ref lngCurrentRow);
             }
         }
         

@@ -12,17 +12,17 @@ namespace Word_OCX {
     /// The control's source interface: the control calls these on the sink it was advised.
     /// </summary>
     public interface __WordOCX {
-        void CurrentField(ref string a);
-        void CurrentColumn(ref int a);
-        void CurrentRow(ref int a);
+        void CurrentField(ref string strCurrentField);
+        void CurrentColumn(ref int lngCurrentColumn);
+        void CurrentRow(ref int lngCurrentRow);
     }
 
     public interface __WordOCX_Event {
     }
 
-    public delegate void __WordOCX_CurrentFieldEventHandler(ref string a);
+    public delegate void __WordOCX_CurrentFieldEventHandler(ref string strCurrentField);
 
-    public delegate void __WordOCX_CurrentColumnEventHandler(ref int a);
+    public delegate void __WordOCX_CurrentColumnEventHandler(ref int lngCurrentColumn);
 
-    public delegate void __WordOCX_CurrentRowEventHandler(ref int a);
+    public delegate void __WordOCX_CurrentRowEventHandler(ref int lngCurrentRow);
 }
