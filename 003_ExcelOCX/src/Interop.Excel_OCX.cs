@@ -50,7 +50,7 @@ namespace Excel_OCX {
             // are then left unset.
             System.Guid g = new System.Guid(new byte[] {81,149,33,70,184,189,98,66,171,124,211,44,136,23,233,228});
             this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(pCP));
+            this.m_ConnectionPoint = pCP;
             // The sink list is created only after the connection point lookup has returned, so it
             // exists only when a connection point was obtained.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();

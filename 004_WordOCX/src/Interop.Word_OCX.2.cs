@@ -11,12 +11,11 @@ namespace Word_OCX
     /// every call into the component, and no managed body exists. With no InterfaceType attribute
     /// the interface counts as dual, so early-bound calls go through vtable slots that follow
     /// IDispatch in declaration order. Moving, inserting or removing a member shifts every later
-    /// slot, and calls then reach the wrong method. The TypeLibType value is a TypeLibTypeFlags
-    /// sum: 4304 = 4096 + 128 + 64 + 16, that is FDispatchable, FNonExtensible, FDual and FHidden.
+    /// slot, and calls then reach the wrong method.
     /// </summary>
     [ComImport]
     [Guid("1B081330-C242-49C5-A3EF-5EBF666D9FF9")]
-    [TypeLibType(4304)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FHidden)]
     public interface _WordOCX
     {
         /// <summary>

@@ -13,7 +13,7 @@ namespace Word_OCX {
     [GuidAttribute("819E0DDB-B271-47A1-ADC6-912F7CDCEF96")]
     [ClassInterfaceAttribute(ClassInterfaceType.None)]
     [ComSourceInterfacesAttribute("Word_OCX.__WordOCX\0\0")]
-    [TypeLibTypeAttribute(((short)(36)))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
     public class WordOCXClass : _WordOCX, WordOCX, __WordOCX_Event {
         
         /// <summary>
@@ -823,9 +823,8 @@ namespace Word_OCX {
         public virtual extern short MultiLineTextToOneDArray([In] [MarshalAs(UnmanagedType.BStr)] string strText, [In] [Out] [MarshalAs(UnmanagedType.Struct)] ref object varArray, [In] [Optional] [MarshalAs(UnmanagedType.BStr)] string strDelimiter);
         
         /// <summary>
-        /// The params array is marshalled as a SAFEARRAY of VARIANTs, so any number of sort
-        /// arguments can follow the array. Its DispId sits far past the others and must stay fixed
-        /// for late-bound callers.
+        /// SortOrder is an array passed by ref and marshalled as a SAFEARRAY of VARIANTs. Its DispId
+        /// sits far past the others and must stay fixed for late-bound callers.
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [DispIdAttribute(1610809508)]
