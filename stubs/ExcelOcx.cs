@@ -1,6 +1,6 @@
 // Stand-in for the Excel ActiveX control and Excel behind it (neither can be had here): the
 // members the program calls. The workbook's sheet is written to export.csv next to the program
-// after each call.
+// after each call that changes it.
 using System;
 using System.Collections.Generic;
 using System.IO;

@@ -136,7 +136,7 @@ namespace AxExcel_OCX
 		}
 		
 		/// <summary>
-		/// Rows are Int32 and columns are Excel_OCX.ColType throughout this class. The page-break
+		/// Rows are Int32 and columns are Excel_OCX.ColType here. The page-break
 		/// kind is optional.
 		/// </summary>
 		public virtual short InsertPageBreak(ref System.Int32 lngRow, ref Excel_OCX.ColType lngCol, [Optional] ref Excel_OCX.XLPageBreakType lngPageBreak)

@@ -172,8 +172,8 @@ namespace Excel_OCX
     public enum PasteSpecialOperation
     {
         /// <summary>
-        /// Members are listed out of numeric order; Multiply (4) comes before Subtract (3) in
-        /// value, so order of declaration means nothing.
+        /// Members are listed out of numeric order; Multiply (4) is declared before Subtract (3),
+        /// so order of declaration means nothing.
         /// </summary>
         xloPasteSpecialOperationAdd = 2,
         xloPasteSpecialOperationDivide = 5,
