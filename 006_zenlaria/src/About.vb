@@ -28,6 +28,6 @@ Public Class About
     Private Sub setText()
         Me.Text = Text_.about
         Button1.Text = Text_.ok
-        Label1.Text = "GARTEDOR 4.1"
+        Label1.Text = GlobalData.nameOfProgram
     End Sub
 End Class

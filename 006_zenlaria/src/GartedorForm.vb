@@ -67,14 +67,14 @@ Public Class GartedorForm
 			changeLanguage(GlobalData.frenchFile)
 		Else
 			' When the stored file matches none of the three names, the result depends on
-			' which constant equals the literal "gartedorInSwe.txt". If neither does, no language
+			' which constant equals GlobalData.defaultLanguageFile. If neither does, no language
 			' is set here.
-			If ("gartedorInSwe.txt" = GlobalData.swedishFile) Then
+			If (GlobalData.defaultLanguageFile = GlobalData.swedishFile) Then
 				setLanguage(GlobalData.swedish)
 				menuSvenska.Checked = True
 				Text_.swedish()
 				changeLanguage(GlobalData.swedishFile)
-			ElseIf ("gartedorInSwe.txt" = GlobalData.englishFile) Then
+			ElseIf (GlobalData.defaultLanguageFile = GlobalData.englishFile) Then
 				setLanguage(GlobalData.english)
 				menuEnglish.Checked = True
 				Text_.english()
@@ -222,11 +222,10 @@ Public Class GartedorForm
        ''' shown only in AFS mode.
        ''' </summary>
        Private Sub menuExpertClicked()
-           Dim t As Boolean = True
            Dim expertmode As Integer
            GlobalData.qec = menuQEC.Checked
            GlobalData.afs = menuAFS.Checked
-           If (GlobalData.qec = t) Then
+           If (GlobalData.qec = True) Then
                expertmode = 1
                toolbarDown.Buttons.Item(16).Visible = False
            ElseIf (GlobalData.afs = True) Then
@@ -239,12 +238,12 @@ Public Class GartedorForm
 
            ' Only the physical and open views take the mode. The casts sit in Try because
            ' currentPanel may be another panel type; the exception is ignored.
-           If (toolbarLeft.Buttons.Item(2).Pushed = t) Then
+           If (toolbarLeft.Buttons.Item(2).Pushed = True) Then
                Try
                    CType(currentPanel, PhysicalSituationPanel).setExpertMode(expertmode)
                Catch ex As Exception
                End Try
-           ElseIf (toolbarLeft.Buttons.Item(1).Pushed = t) Then
+           ElseIf (toolbarLeft.Buttons.Item(1).Pushed = True) Then
                Try
                    CType(currentPanel, OpenPanel).setexpertMode(expertmode)
                Catch ex As Exception
@@ -709,7 +708,7 @@ Public Class GartedorForm
 
 
 	Private Sub setText()
-		Me.Text = "GARTEDOR 4.1"
+		Me.Text = GlobalData.nameOfProgram
 		Me.Text &= " demo"
 		'buttons
 		menuComments.Text = Text_.comHL1
@@ -810,7 +809,7 @@ Public Class GartedorForm
 			videoCap.Connected = True
 			GlobalData.isFilmInitiated = True
 		Catch ex As Exception
-			Dim res As DialogResult = MessageBox.Show(Text_.checkCameraConnection, Text_.cameraError, MessageBoxButtons.OK, MessageBoxIcon.Error)
+			MessageBox.Show(Text_.checkCameraConnection, Text_.cameraError, MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
 
 		filmStarted()
@@ -941,7 +940,7 @@ Public Class GartedorForm
 
 			' CInt throws when the hour pair holds a hex letter, and the catch then returns
 			' "00:00:00".
-			Dim jj As Integer = CInt(hh)
+			Dim hourNumber As Integer = CInt(hh)
 			Return hh & ":" & mm & ":" & ss
 		Catch ex As Exception
 			Return "00:00:00"
@@ -951,11 +950,11 @@ Public Class GartedorForm
 	Private Function mediaGetTime() As String
 		Try
 			Dim position As Long = videoCap.PlayerGetPos()
-			Dim milliseconds As Integer
+			Dim seconds As Integer
 			Dim hours As Integer
 			Dim minutes As Integer
 			Dim hs As String
-			Dim ms As String
+			Dim mm As String
 			Dim ss As String
 			' Whole hours, then whole minutes, are taken off the millisecond position. The
 			' rest is divided by 1000 and rounded by CInt. Example: 3725400 ms gives 1 hour, 2
@@ -968,21 +967,21 @@ Public Class GartedorForm
 				minutes = minutes + 1
 				position = position - 60000
 			End While
-			milliseconds = CInt((position / 1000))
+			seconds = CInt((position / 1000))
 			hs = CStr(hours)
-			ms = CStr(minutes)
-			ss = CStr(milliseconds)
+			mm = CStr(minutes)
+			ss = CStr(seconds)
 			' Each part is padded to two digits. Hours of 100 or more stay longer.
 			If (hs.Length = 1) Then
 				hs = "0" & hs
 			End If
-			If (ms.Length = 1) Then
-				ms = "0" & ms
+			If (mm.Length = 1) Then
+				mm = "0" & mm
 			End If
 			If (ss.Length = 1) Then
 				ss = "0" & ss
 			End If
-			Return hs & ":" & ms & ":" & ss
+			Return hs & ":" & mm & ":" & ss
 		Catch ex As Exception
 			Return "00:00:00"
 		End Try
@@ -1020,7 +1019,7 @@ Public Class GartedorForm
 		videoCap.PlayerSetPos(pos)
 	End Sub
 
-	'removes options to save, print, preview etc
+	'enables or disables printing, preview and Word export (menus and toolbar)
 	Public Sub setEnabled(ByVal enabled As Boolean)
 		menuPrint.Enabled = enabled
 		menuPreview.Enabled = enabled
@@ -1040,7 +1039,7 @@ Public Class GartedorForm
 				Me.Text &= " (" & Text_.unsaved & ")"
 			End If
 		Else
-			Me.Text = "GARTEDOR 4.1"
+			Me.Text = GlobalData.nameOfProgram
 		End If
 	End Sub
 
@@ -1201,10 +1200,8 @@ Public Class GartedorForm
 			Dim qecmodified As Boolean = False
 			Dim afsmodified As Boolean = False
 			Dim sf As SituationAndFilmInfo = SituationsAndInfoManager.getInstance().getInfo()
-			Dim sit As Situation
 			Dim i As Integer
 			For i = 0 To (sf.getNumberOfSits() - 1)
-				sit = CType(sf.getSits().Item(i), Situation)
 				If sf.isQECModified Then
 					qecmodified = True
 				End If
@@ -1252,14 +1249,12 @@ Public Class GartedorForm
 	End Sub
 
 	Private Sub saveAs()
-		Dim filename As String
 		Dim saveFileDialog As New SaveFileDialog
 		saveFileDialog.Title = Text_.saveGartedorFile
 		saveFileDialog.Filter = ".vid files (*.vid)|*.vid"
 		saveFileDialog.FileName = "temp"
 		saveFileDialog.RestoreDirectory = True
 
-		filename = SituationsAndInfoManager.getInstance().getInfo().getFileName()
 		If saveFileDialog.ShowDialog = DialogResult.OK Then
 			SituationsAndInfoManager.getInstance().getInfo().setFileName(saveFileDialog.FileName)
 			setFilename(saveFileDialog.FileName)
@@ -1380,7 +1375,7 @@ Public Class GartedorForm
            If Me.menuSaveFilmSeq.Checked Then
                createSeq()
            End If
-           'get a frame from VIDEOCAP and time and save it
+           'read the time and save it
            Dim pos As String
 
            If (fromcamera = True) Then
@@ -1392,7 +1387,7 @@ Public Class GartedorForm
            'save h:m:s to situation object
            SituationManager.getInstance().getSituation().setPosition(pos)
 
-           'if comments then add situation
+           'if comments are on, add the comment headings
            If Me.menuComments.Checked Then
                ' The three comment headings are added only while the comments menu is checked.
                Dim comment As String() = {Text_.comHL2, Text_.comHL3, Text_.comHL4}
@@ -1438,7 +1433,7 @@ Public Class GartedorForm
                createSeq()
            End If
 
-           'get a frame from VIDEOCAP and time and save it
+           'read the time and save it
            Dim pos As String
 
            If (fromcamera = True) Then
@@ -1450,7 +1445,7 @@ Public Class GartedorForm
            'save h:m:s to situation object
            SituationManager.getInstance().getSituation().setPosition(pos)
 
-           'if comments then add situation
+           'if comments are on, add the comment headings
            If Me.menuComments.Checked Then
                Dim comment As String() = {Text_.comHL2, Text_.comHL3, Text_.comHL4}
                SituationManager.getInstance().getSituation().setComment(comment)
@@ -1633,7 +1628,6 @@ Public Class GartedorForm
 	''' set back 1200 ms.
 	''' </summary>
 	Private Sub createSeq()
-		Dim time As Integer = 1
 		'if camera
 		If fromcamera Then
 			recordTimer1.Start()
@@ -1690,20 +1684,20 @@ Public Class GartedorForm
 	End Sub 'setAfsMode
 
 	''' <summary>
-	''' Key values 37 and 39 are the left and right arrow keys. They step like toolbarDown 4 and
+	''' The left and right arrow keys step like toolbarDown 4 and
 	''' 5; up and down do nothing.
 	''' </summary>
 	Private Sub keyPressed(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
-		If e.KeyValue = 38 Then 'up
-		ElseIf e.KeyValue = 40 Then 'down
-		ElseIf e.KeyValue = 37 Then 'left
+		If e.KeyValue = Keys.Up Then
+		ElseIf e.KeyValue = Keys.Down Then
+		ElseIf e.KeyValue = Keys.Left Then
 			If (fromcamera = True) Then
 				videoCap.VCRSetMode(11)
 			Else
 				mediasteprewind()
 			End If
 
-		ElseIf e.KeyValue = 39 Then 'right
+		ElseIf e.KeyValue = Keys.Right Then
 			If (fromcamera = True) Then
 				videoCap.VCRSetMode(10)
 			Else
