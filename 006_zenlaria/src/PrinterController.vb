@@ -131,19 +131,18 @@ Public Class PrinterController
             End If
         Next
 
-        Dim printdoc As PrintDialog = New PrintDialog
+        Dim printerDialog As PrintDialog = New PrintDialog
 
         ' The handler has to be attached before Print or ShowDialog, since both raise PrintPage
         ' through PrintDocument1.
         AddHandler PrintDocument1.PrintPage, AddressOf PrintDocument1_PrintPage
 
-        If print = True Then 'The document should be printed directly without need to print out the whole document
+        If print = True Then 'Print after the printer dialog, without preview
 
-            printdoc = New PrintDialog
-            printdoc.Document = PrintDocument1
+            printerDialog.Document = PrintDocument1
 
             Dim dialogResult1 As DialogResult
-            dialogResult1 = printdoc.ShowDialog
+            dialogResult1 = printerDialog.ShowDialog
             ' Cancelling the printer dialog prints nothing.
             If dialogResult1 = Windows.Forms.DialogResult.OK Then
 
@@ -152,7 +151,7 @@ Public Class PrinterController
                 Try
                     PrintDocument1.Print()
                 Catch ex As Exception
-                    Dim dialogResult2 As DialogResult = MessageBox.Show("check printer", "error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    MessageBox.Show("check printer", "error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
 
 
@@ -178,22 +177,21 @@ Public Class PrinterController
 
         situation = SituationManager.getInstance.getSituation()
 
-        Dim printdoc As PrintDialog = New PrintDialog
+        Dim printerDialog As PrintDialog = New PrintDialog
         AddHandler PrintDocument1.PrintPage, AddressOf PrintDocument1_PrintPage
 
         If print = True Then
 
-            printdoc = New PrintDialog
-            printdoc.Document = PrintDocument1
+            printerDialog.Document = PrintDocument1
 
             Dim dialogResult1 As DialogResult
-            dialogResult1 = printdoc.ShowDialog
+            dialogResult1 = printerDialog.ShowDialog
             If dialogResult1 = Windows.Forms.DialogResult.OK Then
 
                 Try
                     PrintDocument1.Print()
                 Catch ex As Exception
-                    Dim dialogResult2 As DialogResult = MessageBox.Show("Check that printer is correctly connected", "Ingen utskrift", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    MessageBox.Show("Check that printer is correctly connected", "Ingen utskrift", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
             End If
         Else
@@ -553,14 +551,14 @@ Public Class PrinterController
 
             If expData.getAfsAnswer(7) = 1 Then
                 gText = "Arbetscykeln upprepas flera gånger i minuten under minst en timme av arbetsskiftet eller många gånger i timmen under minst"
-                Dim fjutt As String = "halva arbetsskiftet."
+                Dim gText2 As String = "halva arbetsskiftet."
                 e.Graphics.DrawString(gText, printFont2, Brushes.Black, 80, column)
                 e.Graphics.FillEllipse(backRectColor2, 60, column + 1, 15, 15)
                 e.Graphics.DrawEllipse(drawpen, 60, column + 1, 15, 15)
                 ' This item takes two lines. The second line sits 17 below the first, then the
                 ' next item follows 20 further down.
                 column = column + 17
-                e.Graphics.DrawString(fjutt, printFont2, Brushes.Black, 80, column)
+                e.Graphics.DrawString(gText2, printFont2, Brushes.Black, 80, column)
                 column = column + 20
             ElseIf expData.getAfsAnswer(7) = 2 Then
                 gText = "Arbetscykeln upprepas flera gånger i minuten under minst halva arbetsskiftet."
@@ -675,9 +673,9 @@ Public Class PrinterController
         e.Graphics.DrawLine(drawpen, 50, 1060, 770, 1060)
         ' The logo is read from disk on every page, and FromFile throws if the GlobalData.alilogo
         ' file is missing.
-        Dim im As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
-        Dim reek As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
-        e.Graphics.DrawImage(im, reek)
+        Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
+        Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
+        e.Graphics.DrawImage(logo, logoRect)
     End Sub
 
     ''' <summary>
@@ -1046,9 +1044,9 @@ Public Class PrinterController
         e.Graphics.DrawString(score.ToString + " (" + levelText + ")", printFont2, Brushes.Black, 360, 1005)
 
         e.Graphics.DrawLine(drawpen, 50, 1060, 770, 1060)
-        Dim im As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
-        Dim reek As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
-        e.Graphics.DrawImage(im, reek)
+        Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
+        Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
+        e.Graphics.DrawImage(logo, logoRect)
     End Sub
     ''' <summary>
     ''' Multi-page expert report, one page per call. whatsDone names the page to draw, and each
@@ -1151,9 +1149,9 @@ Public Class PrinterController
             e.Graphics.DrawImage(vidarpic, rect)
 
             e.Graphics.DrawLine(drawpen, 50, 1060, 770, 1060)
-            Dim im As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
-            Dim reek As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
-            e.Graphics.DrawImage(im, reek)
+            Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
+            Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
+            e.Graphics.DrawImage(logo, logoRect)
 
             '*** Ändring för att filmare vill ha slutsats
 
@@ -1296,9 +1294,9 @@ Public Class PrinterController
             ' Whole-shift AFS page, drawn from the film-wide answers in info. It comes after the
             ' conclusion and before the situation pages.
             e.Graphics.DrawLine(drawpen, 50, 1060, 770, 1060)
-            Dim im As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
-            Dim reek As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
-            e.Graphics.DrawImage(im, reek)
+            Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
+            Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
+            e.Graphics.DrawImage(logo, logoRect)
 
             Dim backRectColor As System.Drawing.SolidBrush = New SolidBrush(Color.Red)
             Dim backRectColor2 As System.Drawing.SolidBrush = New SolidBrush(Color.Yellow)
@@ -1723,12 +1721,12 @@ Public Class PrinterController
 
                 If info.getAfsAnswer(5) = 1 Then
                     gText = "Arbetscykeln upprepas flera gånger i minuten under minst en timme av arbetsskiftet eller många gånger i timmen under minst"
-                    Dim fjutt As String = "halva arbetsskiftet."
+                    Dim gText2 As String = "halva arbetsskiftet."
                     e.Graphics.DrawString(gText, printFont2, Brushes.Black, 80, column)
                     e.Graphics.FillEllipse(backRectColor2, 60, column + 1, 15, 15)
                     e.Graphics.DrawEllipse(drawpen, 60, column + 1, 15, 15)
                     column = column + 17
-                    e.Graphics.DrawString(fjutt, printFont2, Brushes.Black, 80, column)
+                    e.Graphics.DrawString(gText2, printFont2, Brushes.Black, 80, column)
                     column = column + 20
                 ElseIf info.getAfsAnswer(5) = 2 Then
                     gText = "Arbetscykeln upprepas flera gånger i minuten under minst halva arbetsskiftet."
@@ -1890,9 +1888,9 @@ Public Class PrinterController
             ' The step is always two, even when only one slot was drawn, since that happens only
             ' on the last page.
             pageIndex = pageIndex + 2
-            Dim im As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
-            Dim reek As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
-            e.Graphics.DrawImage(im, reek)
+            Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
+            Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
+            e.Graphics.DrawImage(logo, logoRect)
         End If
 
     End Sub
@@ -1994,9 +1992,9 @@ Public Class PrinterController
         Dim rec As System.Drawing.Rectangle = New Rectangle(360, 100, 360, 270)
         e.Graphics.DrawImage(img, rec)
 
-        Dim im As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
-        Dim reek As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
-        e.Graphics.DrawImage(im, reek)
+        Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
+        Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
+        e.Graphics.DrawImage(logo, logoRect)
 
 
     End Sub
@@ -2318,17 +2316,17 @@ Public Class PrinterController
             pageIndex = pageIndex + 2
 
         End If
-        Dim im3 As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
-        Dim reek3 As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
-        e.Graphics.DrawImage(im3, reek3)
+        Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
+        Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
+        e.Graphics.DrawImage(logo, logoRect)
 
 
     End Sub
 
     ''' <summary>
     ''' Wraps a situation's comment, an array of paragraphs, into rows shorter than width
-    ''' characters. A null array gives one empty row and a null paragraph counts as empty, so
-    ''' callers always get at least one row. Each paragraph starts a new row.
+    ''' characters. A null array gives one empty row, an empty array gives no rows, and a null
+    ''' paragraph counts as empty. Each paragraph starts a new row.
     ''' </summary>
     Private Function setCommentRows(ByVal s As Situation, ByVal width As Integer) As ArrayList
         Dim BgRows As New ArrayList
@@ -2342,19 +2340,17 @@ Public Class PrinterController
                 If Background Is Nothing Then
                     Background = ""
                 End If
-                Dim t2 As Integer
                 Dim cut As Integer
                 Dim temp As String
                 Dim temp2 As String
 
-                t2 = width
                 ' The cut is made at the last space inside the first width characters, so a row
                 ' holds at most width - 1 characters. The space stays at the front of the
                 ' remainder, so continued rows begin with a space. Each window needs a space after
                 ' position 0. With none, LastIndexOf returns -1 and Substring throws. With the
                 ' only space at 0, the text does not get shorter.
-                While Background.Length > t2 - 1
-                    temp = Background.Substring(0, t2)
+                While Background.Length > width - 1
+                    temp = Background.Substring(0, width)
                     cut = temp.LastIndexOf(" "c)
                     temp2 = temp.Substring(0, cut)
                     BgRows.Add(temp2)
