@@ -35,9 +35,9 @@ Partial Public Class ExcelController
         Next
         ' kolla om excel är installerat
         If ExcelOCX.IsExcelAvailable Then
-            Dim usedColum As Integer
+            Dim usedRow As Integer
 
-            usedColum = 1
+            usedRow = 1
 
             ExcelOCX.OpenWorkbook()
             ExcelOCX.UnhideExcel()
@@ -47,13 +47,13 @@ Partial Public Class ExcelController
             ' andra parametern är radnummret där den ska stå
             ' tredje parameter är kolumnnumret
 
-            ExcelOCX.SingleLineTextToExcel(Text_.type, usedColum, Excel_OCX.ColType.xlo_A)
-            ExcelOCX.SingleLineTextToExcel(Text_.subject, usedColum, Excel_OCX.ColType.xlo_B)
-            ExcelOCX.SingleLineTextToExcel(Text_.situationNo, usedColum, ColType.xlo_C)
-            ExcelOCX.SingleLineTextToExcel(Text_.positionOnTape, usedColum, Excel_OCX.ColType.xlo_D)
-            ExcelOCX.SingleLineTextToExcel(Text_.comment, usedColum, ColType.xlo_E)
-            ExcelOCX.SingleLineTextToExcel(Text_.frequency, usedColum, Excel_OCX.ColType.xlo_F)
-            ExcelOCX.SingleLineTextToExcel(Text_.data, usedColum, Excel_OCX.ColType.xlo_G)
+            ExcelOCX.SingleLineTextToExcel(Text_.type, usedRow, Excel_OCX.ColType.xlo_A)
+            ExcelOCX.SingleLineTextToExcel(Text_.subject, usedRow, Excel_OCX.ColType.xlo_B)
+            ExcelOCX.SingleLineTextToExcel(Text_.situationNo, usedRow, ColType.xlo_C)
+            ExcelOCX.SingleLineTextToExcel(Text_.positionOnTape, usedRow, Excel_OCX.ColType.xlo_D)
+            ExcelOCX.SingleLineTextToExcel(Text_.comment, usedRow, ColType.xlo_E)
+            ExcelOCX.SingleLineTextToExcel(Text_.frequency, usedRow, Excel_OCX.ColType.xlo_F)
+            ExcelOCX.SingleLineTextToExcel(Text_.data, usedRow, Excel_OCX.ColType.xlo_G)
 
             Dim j As Integer
             Dim k As Integer
@@ -74,9 +74,9 @@ Partial Public Class ExcelController
             Dim lineNo As Integer
             Dim complaintNo As Integer
 
-            ' Despite its name, usedColum is the row. Row 1 holds the headings, and each situation
-            ' from every file gets its own row from row 2 down.
-            usedColum = 2
+            ' Row 1 holds the headings, and each situation from every file gets its own row from
+            ' row 2 down.
+            usedRow = 2
 
             For i = 0 To movieinfos.Count - 1 'Every coder
                 info = movieinfos.Item(i)
@@ -87,19 +87,19 @@ Partial Public Class ExcelController
                     '=================Physical ================
                     If s.Item(j).isphysical Then
                         '=================Situation=================
-                        ExcelOCX.SingleLineTextToExcel("1", usedColum, Excel_OCX.ColType.xlo_A)
+                        ExcelOCX.SingleLineTextToExcel("1", usedRow, Excel_OCX.ColType.xlo_A)
                     Else
                         ' The type column holds 1 for physical situations and 2 for all others.
-                        ExcelOCX.SingleLineTextToExcel("2", usedColum, Excel_OCX.ColType.xlo_A)
+                        ExcelOCX.SingleLineTextToExcel("2", usedRow, Excel_OCX.ColType.xlo_A)
                     End If
                     '=================Person=================
-                    ExcelOCX.SingleLineTextToExcel(person, usedColum, Excel_OCX.ColType.xlo_B)
+                    ExcelOCX.SingleLineTextToExcel(person, usedRow, Excel_OCX.ColType.xlo_B)
                     '=================Name=================
                     name = s.Item(j).getName()
-                    ExcelOCX.SingleLineTextToExcel(name, usedColum, Excel_OCX.ColType.xlo_C)
+                    ExcelOCX.SingleLineTextToExcel(name, usedRow, Excel_OCX.ColType.xlo_C)
                     '================Position================
                     position = s.Item(j).getposition()
-                    ExcelOCX.SingleLineTextToExcel(position, usedColum, Excel_OCX.ColType.xlo_D)
+                    ExcelOCX.SingleLineTextToExcel(position, usedRow, Excel_OCX.ColType.xlo_D)
                     '================Comment==================
                     time = s.Item(j).getTimeUnit()
                     frequency = s.Item(j).getNumberOfTimes()
@@ -111,19 +111,19 @@ Partial Public Class ExcelController
                         For lineNo = 0 To comment.Length - 1
                             line &= comment(lineNo) & " "
                         Next
-                        ExcelOCX.SingleLineTextToExcel(line, usedColum, Excel_OCX.ColType.xlo_E)
+                        ExcelOCX.SingleLineTextToExcel(line, usedRow, Excel_OCX.ColType.xlo_E)
                     End If
                     '===============Frequency==============
-                    ExcelOCX.SingleLineTextToExcel(frequency & "/" & time, usedColum, ColType.xlo_F)
+                    ExcelOCX.SingleLineTextToExcel(frequency & "/" & time, usedRow, ColType.xlo_F)
                     '===================Physical==================
                     If s.Item(j).isphysical Then
                         For k = 0 To s.Item(j).getNumberOfBodyparts - 1 'Bodyparts
                             bodyparts = s.Item(j).getBodypartAsStringAt(k)
                             painCount = s.Item(j).getBodypartPainAt(k)
                             ' Each body part takes two columns, name then pain. For example, k = 2
-                            ' writes to data + 4 and data + 5.
-                            ExcelOCX.SingleLineTextToExcel(bodyparts, usedColum, Excel_OCX.ColType.xlo_G + 2 * k)
-                            ExcelOCX.SingleLineTextToExcel(painCount, usedColum, Excel_OCX.ColType.xlo_G + 1 + 2 * k)
+                            ' writes to xlo_G + 4 and xlo_G + 5.
+                            ExcelOCX.SingleLineTextToExcel(bodyparts, usedRow, Excel_OCX.ColType.xlo_G + 2 * k)
+                            ExcelOCX.SingleLineTextToExcel(painCount, usedRow, Excel_OCX.ColType.xlo_G + 1 + 2 * k)
                         Next
                         '================Psycological===================
                     Else
@@ -143,14 +143,14 @@ Partial Public Class ExcelController
                         lineNo = 0
                         ' Only lines where getNumberOf_ returns 1 count as complaints. complaintNo
                         ' numbers those lines, and lineNo packs the chosen ones into adjacent
-                        ' columns. For example, answers {0, 2} fill data and data + 1.
+                        ' columns. For example, answers {0, 2} fill xlo_G and xlo_G + 1.
                         While sr.Peek <> -1
                             complaint = sr.ReadLine()
                             If GlobalData.getNumberOf_(complaint) = 1 Then
                                 ' ArrayList.Contains uses Equals, so only Integer answers will
                                 ' match.
                                 If complaints.Contains(complaintNo) Then
-                                    ExcelOCX.SingleLineTextToExcel(complaint, usedColum, Excel_OCX.ColType.xlo_G + lineNo)
+                                    ExcelOCX.SingleLineTextToExcel(complaint, usedRow, Excel_OCX.ColType.xlo_G + lineNo)
                                     lineNo = lineNo + 1
                                 End If
                                 complaintNo = complaintNo + 1
@@ -163,18 +163,17 @@ Partial Public Class ExcelController
                         If complaints.Contains(complaintNo) Then
                             Dim res As String
                             res = s.Item(j).getAnythingAlternative
-                            ExcelOCX.SingleLineTextToExcel(res, usedColum, Excel_OCX.ColType.xlo_G + lineNo)
+                            ExcelOCX.SingleLineTextToExcel(res, usedRow, Excel_OCX.ColType.xlo_G + lineNo)
                         End If
                     End If
-                    usedColum = usedColum + 1
+                    usedRow = usedRow + 1
                 Next
             Next
 
             ' Only columns A to S are resized.
             ExcelOCX.AdjustColumnWidths("A:S")
         Else
-            Dim msgbox As Integer
-            msgbox = MessageBox.Show(Text_.msExcelIsNotAvailable, Text_.msExcelError, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Text_.msExcelIsNotAvailable, Text_.msExcelError, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 

@@ -283,8 +283,8 @@ Partial Public Class WordController
                     Dim sitAlternatives As ArrayList = sits(i).getAnswers()
                     ' The question file defaults to GlobalData.textFile with its last 4 characters
                     ' replaced by "Q.txt", so "list.txt" becomes "listQ.txt". A file named like
-                    ' the film, with its last 3 characters replaced by "txt", wins if it exists,
-                    ' so "clip.avi" looks for "clip.txt".
+                    ' the saved analysis file, with its last 3 characters replaced by "txt", wins if
+                    ' it exists, so "work.vid" looks for "work.txt".
                     Dim filename1 As String = GlobalData.textFile.Substring(0, GlobalData.textFile.Length - 4) + "Q.txt"
                     ' The length check keeps Substring from getting a negative length when the
                     ' name is 3 characters or shorter.
@@ -421,8 +421,7 @@ Partial Public Class WordController
             ' Restores the control's default font after all the situations are written.
             WordOCX.Font = New Font("Times New Roman", 10, FontStyle.Regular, GraphicsUnit.Point)
         Else
-            Dim res As DialogResult
-            res = MessageBox.Show(Text_.msWordIsNotAvailable, Text_.msWordError, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Text_.msWordIsNotAvailable, Text_.msWordError, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End If
 

@@ -22,7 +22,7 @@ Partial Public Class WordController
 
         'Here physical situations is printed after each other
         '1 page contains each situation 
-        Dim tomt As Integer
+        Dim printedComments As Integer
         Dim actFile
         Dim samling As SituationAndFilmInfo
         Dim downleft As Boolean = True
@@ -51,7 +51,7 @@ Partial Public Class WordController
             End If
             Dim i As Int32
 
-            WordOCX.OpenDocument(Nothing, False, Nothing, Nothing, Nothing, False, 0, 0, 0, 0, 0, 0, 0)
+            WordOCX.OpenDocument(Nothing, False, Nothing, Nothing, Nothing, False, PageOrientationType.wdoOrientPortrait, 0, 0, 0, 0, 0, 0)
             WordOCX.Font = New Font("Times New Roman", 10, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
             WordOCX.SetPageTopMargin(20)
             WordOCX.SetPageBottomMargin(20)
@@ -205,14 +205,12 @@ Partial Public Class WordController
                 Try
                     ' Called without an argument, getComment is expected to return the whole
                     ' comment array. Its Length is read late-bound.
-                    Dim numberOfC As Integer = CType(ps(i).getComment(), Object).Length
+                    Dim numberOfC As Integer = ps(i).getComment().Length
 
                     For cCounter = 0 To numberOfC - 1
                         comm.Add(ps(i).getComment(cCounter))
 
-                        Dim acc As Object
-                        acc = ps(i).getComment(cCounter)
-                        Dim len As Integer = acc.length()
+                        Dim len As Integer = ps(i).getComment(cCounter).length()
                         Do While (len > 120)
                             len = len - 120
 
@@ -530,16 +528,12 @@ Partial Public Class WordController
                 ' As in the physical branch, a failure while reading comments is swallowed and
                 ' printing goes on with whatever was collected.
                 Try
-                    Dim numberOfC As Integer = CType(ms(i).getComment(), Object).Length
+                    Dim numberOfC As Integer = ms(i).getComment().Length
                     For cCounter = 0 To numberOfC - 1
 
                         comm.Add(ms(i).getComment(cCounter))
 
-                        Dim acc As Object
-
-                        acc = ms(i).getComment(cCounter)
-
-                        Dim lenn As Integer = acc.length()
+                        Dim lenn As Integer = ms(i).getComment(cCounter).length()
 
 
                         ' Each full 120 characters beyond the first adds one counted line. For
@@ -555,19 +549,19 @@ Partial Public Class WordController
 
                 End Try
 
-                tomt = 0
+                printedComments = 0
                 For touc = 0 To comm.Count - 1
 
                     If Not comm(touc) = "" Then
                         WordOCX.TextToWord(comm(touc), False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
 
-                        tomt = tomt + 1
+                        printedComments = printedComments + 1
                     End If
 
                 Next
                 ' countAnswers now holds the printed answer rows, the non-empty comments and their
                 ' extra 120-character lines. It sizes the padding below.
-                countAnswers = countAnswers + tomt
+                countAnswers = countAnswers + printedComments
                 ' Two psychosocial situations share a page. downleft starts True, so the first on
                 ' each page is padded to at least 7 lines and the second ends with a page break.
                 ' For example, 4 counted lines give 3 blank lines, and 7 or more give none.

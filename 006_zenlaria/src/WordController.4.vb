@@ -56,14 +56,14 @@ Partial Public Class WordController
             Dim physSits As ArrayList
             Dim img As System.Drawing.Image
             Dim expDat As ExpertData
-            Dim workMoments As ArrayList
+            Dim answerList As ArrayList
             Dim boName As String
             Dim cl As Integer
             Dim commentL As Integer
             Dim in2 As Integer
             Dim en As Integer
             Dim chEn As Integer
-            Dim ad1 As Integer
+            Dim emptyLines As Integer
             Dim sr As System.IO.StreamReader
             Dim path As String
             Dim line As String
@@ -854,7 +854,7 @@ Partial Public Class WordController
                 struk = 0
                 ' getAnswers holds both plain question indices and the composite sub-answer keys,
                 ' all in one list.
-                workMoments = psySits(sit).getAnswers()
+                answerList = psySits(sit).getAnswers()
                 ' The default questionnaire file sits next to GlobalData.textFile. The last four
                 ' characters (a dot and a three-letter extension) are replaced by "Q.txt". For
                 ' example, "C:\data\gartedor.txt" becomes "C:\data\gartedorQ.txt".
@@ -899,11 +899,11 @@ Partial Public Class WordController
                         ' line of class 3 or 4 belongs to this question until the next class-1
                         ' line.
                         If GlobalData.getNumberOf_(line) = 1 Then
-                            ' workMoments is an ArrayList, so Contains compares with Object.Equals
+                            ' answerList is an ArrayList, so Contains compares with Object.Equals
                             ' against a boxed Integer. Stored answers must be boxed Integer
                             ' values; a Long, Short or String with the same number does not match
                             ' and the line is silently left out.
-                            If (workMoments.Contains(in2)) Then
+                            If (answerList.Contains(in2)) Then
                                 WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                                 struk = struk + 1
                             End If
@@ -915,7 +915,7 @@ Partial Public Class WordController
                             ' class-3 line before any class-1 line tests index -1, which an answer
                             ' list of question indices would not hold.
                             If GlobalData.getNumberOf_(line) = 3 Then
-                                If (workMoments.Contains(in2 - 1)) Then
+                                If (answerList.Contains(in2 - 1)) Then
                                     WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                                     struk = struk + 1
                                 End If
@@ -937,7 +937,7 @@ Partial Public Class WordController
                                     ' indices below 100. An eleventh sub-line (chEn = 10) under
                                     ' question 2 would produce 130, the same key as the first
                                     ' sub-line under question 3.
-                                    If (workMoments.Contains(100 + ((in2 - 1) * 10) + chEn)) Then
+                                    If (answerList.Contains(100 + ((in2 - 1) * 10) + chEn)) Then
                                         WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                                         struk = struk + 1
                                     End If
@@ -952,7 +952,7 @@ Partial Public Class WordController
                 ' question index. That extra index marks the free-text "anything else" answer,
                 ' which is printed indented by four spaces. This check must run before the comment
                 ' loop below, which reuses in2 as its counter.
-                If workMoments.Contains(in2) Then
+                If answerList.Contains(in2) Then
                     Dim ans As String = psySits(sit).getAnythingAlternative()
                     WordOCX.TextToWord("    " + ans, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     struk = struk + 1
@@ -993,17 +993,17 @@ Partial Public Class WordController
                         en = en + 1
                     End If
                 Next
-                ' en is added after the comment loop, so it must already hold the comment count
-                ' for struk to reach the padding.
+                ' en is never reset, so it holds the non-empty comments of this and every
+                ' earlier psychological situation; struk takes in that running total.
                 struk = struk + en
                 ' Psychological situations are laid out two per page. frett starts True, so the
                 ' first, third, fifth and so on are padded up to seven lines of text at size 10.
                 ' For example, struk = 4 adds 3 blank lines, and struk of 7 or more adds none.
                 ' That keeps the next situation's picture at a steadier position.
                 If frett Then
-                    ad1 = 7 - struk
-                    If ad1 > 0 Then
-                        insertEmptyLines(ad1, 10)
+                    emptyLines = 7 - struk
+                    If emptyLines > 0 Then
+                        insertEmptyLines(emptyLines, 10)
                     End If
                 End If
                 ' Only the second situation of each pair ends with a page break, so each pair
@@ -1025,8 +1025,7 @@ Partial Public Class WordController
 
         Else
 
-            Dim dr As DialogResult
-            dr = MessageBox.Show(Text_.msWordIsNotAvailable, Text_.msWordError, Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Text_.msWordIsNotAvailable, Text_.msWordError, Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 End Class

@@ -10,7 +10,7 @@ Partial Public Class WordController
 	''' </summary>
 	Private Sub insertEmptyLines(ByVal i As Integer, ByVal size As Integer)
 		For j As Integer = 1 To i
-			WordOCX.TextToWord("", False, "Times New Roman", size, 0, 0, 0, False, False, 0, False, False, False, False, 0)
+			WordOCX.TextToWord("", False, "Times New Roman", size, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
 		Next j
 	End Sub
 
