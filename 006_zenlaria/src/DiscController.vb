@@ -48,7 +48,7 @@ Public MustInherit Class DiscController
 
         Dim found As Boolean
 
-        Const maxNumberOfCommHeaders As Integer = 25
+        Const maxNumberOfSituations As Integer = 25
 
         Dim str As Stream = File.OpenRead(GlobalData.latestSituations)
         Dim sr As New StreamReader(str, System.Text.Encoding.Unicode)
@@ -71,7 +71,7 @@ Public MustInherit Class DiscController
 
         End While
 
-        If sitList.Count > maxNumberOfCommHeaders Then
+        If sitList.Count > maxNumberOfSituations Then
             sitList.RemoveAt(sitList.Count - 1)
         End If
 
@@ -211,11 +211,11 @@ Public MustInherit Class DiscController
 
 
             Else
-                GlobalData.textFile = "gartedorInSwe.txt"
+                GlobalData.textFile = GlobalData.defaultLanguageFile
             End If
 
         Catch ex As Exception
-            GlobalData.textFile = "gartedorInSwe.txt"
+            GlobalData.textFile = GlobalData.defaultLanguageFile
         End Try
        
 

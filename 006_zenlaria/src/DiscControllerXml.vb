@@ -180,7 +180,7 @@ Public Class DiscControllerXml
     ''' <summary>
     ''' All readers share one XmlReader. Each is entered after its start tag, reads children in any
     ''' order, and returns on the end tag with the same name. If input ends first, the function
-    ''' returns Nothing.
+    ''' returns Nothing (readExpert returns what it has read).
     ''' </summary>
     Private Function readMovieInfo(ByRef reader As XmlReader) As MovieInfo
         Dim mi As New MovieInfo
