@@ -36,8 +36,8 @@ Public Class BackPanelAFS
 	
 	'Konstruktor
 	Public Sub New(ByRef tempsit As PhysicalSituation)
-		' The page picture is clicked to open help, so addPictureBox must run before this class
-		' wires pictureBox_Click.
+		' addPictureBox puts the designer's picture on the page; clicking it opens help through
+		' pictureBox_Click.
 		MyBase.New()
 		InitializeComponent()
 		addPictureBox()
@@ -152,7 +152,6 @@ Public Class BackPanelAFS
 	Public Overrides Sub setText()
 		Dim tempAnswer As Integer
 		Dim answer As Integer
-		Dim temptext As ExpertData = tempsit.getExpertData()
 		tempAnswer = SituationsAndInfoManager.getInstance().getInfo().getAfsAnswer(4)
 		
 		panel1.Text = "Vilket alternativ stämmer bäst in på arbetsställningen?"
@@ -347,8 +346,7 @@ Public Class BackPanelAFS
 	''' marked answered even if the Checked test fails.
 	''' </summary>
 	Private Sub radiobutton11_CheckedChanged(sender As Object, e As System.EventArgs) Handles radiobutton11.Click
-		Dim temp As Boolean = True
-		If radiobutton11.Checked = temp Then
+		If radiobutton11.Checked Then
 			SituationsAndInfoManager.getInstance().getInfo().setAfsAnswer(1, 0)
 			' Switching options only hides the other group's checkboxes. Their ticks and stored
 			' answers 28-36 stay as they were.
@@ -359,8 +357,7 @@ Public Class BackPanelAFS
 	End Sub
 
 	Private Sub radiobutton12_CheckedChanged(sender As Object, e As System.EventArgs) Handles radiobutton12.Click
-		Dim temp As Boolean = True
-		If radiobutton12.Checked = temp Then
+		If radiobutton12.Checked Then
 			SituationsAndInfoManager.getInstance().getInfo().setAfsAnswer(1, 1)
 			Me.checkBoxesAndLablesVisible(2)
 		End If
@@ -369,8 +366,7 @@ Public Class BackPanelAFS
 	End Sub
 	
 	Private Sub radiobutton13_CheckedChanged(sender As Object, e As System.EventArgs) Handles radiobutton13.Click
-		Dim temp As Boolean = True
-		If radiobutton13.Checked = temp Then
+		If radiobutton13.Checked Then
 			SituationsAndInfoManager.getInstance().getInfo().setAfsAnswer(1, 2)
 			Me.checkBoxesAndLablesVisible(1)
 		End If

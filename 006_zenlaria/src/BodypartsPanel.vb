@@ -332,7 +332,7 @@ Partial Public Class BodypartsPanel
         Dim height As Integer = Me.pictureBox.Size.Height
         ' e.X and e.Y are relative to the picture box, so they are compared with fractions of its
         ' size. The first matching rectangle wins. The neck comes before the shoulders, so the
-        ' strip they share, y 0.20 to 0.21 and x 0.36 to 0.43, counts as neck.
+        ' strips it shares with them, y 0.20 to 0.21 at x 0.36 to 0.43 and x 0.54 to 0.58, count as neck.
         If (x > 0.36 * width And x < 0.58 * width And y > 0.1 * height And _
             y < 0.21 * height) Then 'nacke
             partClicked = "nacke"
@@ -402,18 +402,18 @@ Partial Public Class BodypartsPanel
             ' clicked to remove it first.
             If Not tempSit.bodypartExists(partClicked) Then
 
-                Dim created As Boolean
+                Dim rightButton As Boolean
 
                 'we open the form where we choose on which scale we should rate the pain
                 If e.Button = Windows.Forms.MouseButtons.Right Then
-                    ' created is True only for a right click and keeps the Boolean default False
+                    ' rightButton is True only for a right click and keeps the Boolean default False
                     ' otherwise.
-                    created = True
+                    rightButton = True
                 End If
 
                 ' A new ScaleForm is made for every click. The field holds only the latest one.
                 scaleForm = New ScaleForm(partClicked, form, isNew, tempSit, _
-                                          created)
+                                          rightButton)
                 ' The dialog is placed at a fixed offset of 380, 180 from the coordinates kept in
                 ' GlobalData.
                 scaleForm.Location = New Point(GlobalData.gartedorFormX + 380, GlobalData.gartedorFormY + 180)

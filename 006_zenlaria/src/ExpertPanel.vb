@@ -28,8 +28,9 @@ Public Class ExpertPanel
         Me.fromPhysForm = fromPhysForm
         Me.hasBody = hasBody
 
-        ' Every tab page edits this clone, not the live situation. Only okButton_Click writes it
-        ' back through setSituation, so Cancel discards edits simply by not calling it.
+        ' The current-situation pages edit this clone, not the live situation. Only okButton_Click
+        ' writes it back through setSituation, so Cancel discards those edits simply by not calling it.
+        ' The whole-shift pages write straight into the shared SituationsAndInfoManager info.
         tempSit = CType(SituationManager.getInstance.getSituation.clone, PhysicalSituation)
         Me.BackColor = System.Drawing.SystemColors.ControlLight
 
@@ -290,13 +291,11 @@ Public Class ExpertPanel
     End Sub
 
     Private Sub tabcontrol_changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabControl.SelectedIndexChanged
-        Dim tempvar As Integer
         If isQec Then
             ' Selecting a tab records its index as analysed. The star comes from the
             ' updateAnalysedTopics call that follows.
             tempSit.getExpertData.topicAnalysedQEC(tabControl.SelectedIndex)
         Else
-            tempvar = tabControl.SelectedIndex
             tempSit.getExpertData.topicAnalysedAFS(tabControl.SelectedIndex)
         End If
         updateAnalysedTopics()
@@ -311,12 +310,10 @@ Public Class ExpertPanel
     End Sub
 
     Private Sub tabcontrol2_changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabControl2.SelectedIndexChanged
-        Dim tempvar As Integer
 
         If isQec Then
             tempSit.getExpertData.topicAnalysedQEC(tabControl2.SelectedIndex)
         Else
-            tempvar = tabControl2.SelectedIndex
             SituationsAndInfoManager.getInstance.getInfo.topicAnalysedAFS(tabControl2.SelectedIndex)
         End If
         updateAnalysedTopics()

@@ -368,10 +368,10 @@ Public Class ExtendedPanel
 		tempq3 = CType(SituationManager.getInstance.getSituation, PhysicalSituation).getExpertData().getExtendedAnswer(2)
 		tempq4 = CType(SituationManager.getInstance.getSituation, PhysicalSituation).getExpertData().getExtendedAnswer(3)
 		' Tab two uses answer slots 0 to 3 of the info object for questions 5 to 8.
-		tempq5 = CType(SituationsAndInfoManager.getInstance.getInfo, SituationAndFilmInfo).getExtendedAnswer(0)
-		tempq6 = CType(SituationsAndInfoManager.getInstance.getInfo, SituationAndFilmInfo).getExtendedAnswer(1)
-		tempq7 = CType(SituationsAndInfoManager.getInstance.getInfo, SituationAndFilmInfo).getExtendedAnswer(2)
-		tempq8 = CType(SituationsAndInfoManager.getInstance.getInfo, SituationAndFilmInfo).getExtendedAnswer(3)
+		tempq5 = SituationsAndInfoManager.getInstance.getInfo.getExtendedAnswer(0)
+		tempq6 = SituationsAndInfoManager.getInstance.getInfo.getExtendedAnswer(1)
+		tempq7 = SituationsAndInfoManager.getInstance.getInfo.getExtendedAnswer(2)
+		tempq8 = SituationsAndInfoManager.getInstance.getInfo.getExtendedAnswer(3)
 
 
 		' A stored value n checks the button whose second digit is n plus 1. For example, 2 checks

@@ -118,8 +118,7 @@ Public Class HandPanelQEC
     ''' again; only a user click does that.
     ''' </summary>
     Private Sub radiobutton11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radiobutton11.Click
-        Dim ja As Boolean = True
-        If Me.radiobutton11.Checked = ja Then
+        If Me.radiobutton11.Checked Then
             Me.tempsit.getExpertData.setQecAnswer(5, 0)
         End If
         ' The question is marked answered even when the Checked test fails, so any click on an
@@ -129,8 +128,7 @@ Public Class HandPanelQEC
     End Sub
 
     Private Sub radiobutton12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radiobutton12.Click
-        Dim ja As Boolean = True
-        If Me.radiobutton12.Checked = ja Then
+        If Me.radiobutton12.Checked Then
             Me.tempsit.getExpertData.setQecAnswer(5, 1)
         End If
         Me.tempsit.getExpertData.qecQuestionAnswered(5)
@@ -138,8 +136,7 @@ Public Class HandPanelQEC
     End Sub
 
     Private Sub radiobutton21_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radiobutton21.Click
-        Dim ja As Boolean = True
-        If Me.radiobutton21.Checked = ja Then
+        If Me.radiobutton21.Checked Then
             Me.tempsit.getExpertData.setQecAnswer(6, 0)
         End If
         Me.tempsit.getExpertData.qecQuestionAnswered(6)
@@ -147,8 +144,7 @@ Public Class HandPanelQEC
     End Sub
 
     Private Sub radiobutton22_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radiobutton22.Click
-        Dim ja As Boolean = True
-        If Me.radiobutton22.Checked = ja Then
+        If Me.radiobutton22.Checked Then
             Me.tempsit.getExpertData.setQecAnswer(6, 1)
         End If
         Me.tempsit.getExpertData.qecQuestionAnswered(6)
@@ -156,8 +152,7 @@ Public Class HandPanelQEC
     End Sub
 
     Private Sub radiobutton23_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radiobutton23.Click
-        Dim ja As Boolean = True
-        If Me.radiobutton23.Checked = ja Then
+        If Me.radiobutton23.Checked Then
             Me.tempsit.getExpertData.setQecAnswer(6, 2)
         End If
         Me.tempsit.getExpertData.qecQuestionAnswered(6)

@@ -104,14 +104,13 @@ Public Class HandlingPanel
     ''' is marked answered even when Checked is false.
     ''' </summary>
     Private Sub radiobutton11_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles radiobutton11.Click
-        Dim checked As Boolean = True
 
         If allSits Then
-            If radiobutton11.Checked = checked Then info.setAfsAnswer(8, 0)
+            If radiobutton11.Checked Then info.setAfsAnswer(8, 0)
             info.afsQuestionAnswered(8)
         Else
             'FÖR EN SITUATION!!
-            If radiobutton11.Checked = checked Then tempsit.getExpertData().setAfsAnswer(6, 0)
+            If radiobutton11.Checked Then tempsit.getExpertData().setAfsAnswer(6, 0)
             tempsit.getExpertData().afsQuestionAnswered(6)
 
         End If
@@ -122,14 +121,13 @@ Public Class HandlingPanel
     End Sub
 
     Private Sub radiobutton12_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles radiobutton12.Click
-        Dim checked As Boolean = True
 
         If allSits Then
-            If radiobutton12.Checked = checked Then info.setAfsAnswer(8, 1)
+            If radiobutton12.Checked Then info.setAfsAnswer(8, 1)
             info.afsQuestionAnswered(8)
         Else
             'FÖR EN SITUATION!!
-            If radiobutton12.Checked = checked Then tempsit.getExpertData().setAfsAnswer(6, 1)
+            If radiobutton12.Checked Then tempsit.getExpertData().setAfsAnswer(6, 1)
             tempsit.getExpertData().afsQuestionAnswered(6)
 
         End If
@@ -138,14 +136,13 @@ Public Class HandlingPanel
     End Sub
 
     Private Sub radiobutton13_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles radiobutton13.Click
-        Dim checked As Boolean = True
 
         If allSits Then
-            If radiobutton13.Checked = checked Then info.setAfsAnswer(8, 2)
+            If radiobutton13.Checked Then info.setAfsAnswer(8, 2)
             info.afsQuestionAnswered(8)
         Else
             'FÖR EN SITUATION!!
-            If radiobutton13.Checked = checked Then tempsit.getExpertData().setAfsAnswer(6, 2)
+            If radiobutton13.Checked Then tempsit.getExpertData().setAfsAnswer(6, 2)
             tempsit.getExpertData().afsQuestionAnswered(6)
 
         End If
@@ -173,8 +170,8 @@ Public Class HandlingPanel
     Private Sub pictureBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pictureBox.Click
 
         ' Opens a new non-modal help window on each click.
-        Dim uuu As AFSHelp5 = New AFSHelp5()
-        uuu.Show()
+        Dim helpForm As AFSHelp5 = New AFSHelp5()
+        helpForm.Show()
     End Sub
 
 

@@ -279,8 +279,8 @@ Public Class LiftPanel
     ''' open several copies.
     ''' </summary>
     Private Sub pictureBox_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pictureBox.Click
-        Dim fbh = New AFSHelp2()
-        fbh.Show()
+        Dim helpForm = New AFSHelp2()
+        helpForm.Show()
     End Sub
 
 End Class

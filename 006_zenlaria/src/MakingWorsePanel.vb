@@ -191,7 +191,7 @@ Partial Public Class MakingWorsePanel
 		' 
 		Me.radiobutton82 = New RadioButton
 		' One Font instance is shared by all radio buttons and labels on the page.
-		Dim systemFont As Font = New Font("Microsoft Sans Serif", CType(8.25F, Single), FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+		Dim systemFont As Font = New Font("Microsoft Sans Serif", 8.25F, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 		
 		radioButton11.Font = systemFont
 		radioButton12.Font = systemFont
@@ -217,13 +217,13 @@ Partial Public Class MakingWorsePanel
 		Me.label8.Font = systemFont
 		' This marker shows next to a text box only while that box is visible. It tells the
 		' user the explanation is needed before getIsOk passes.
-		Dim string1 As String = "*obligatorisk"
-		Me.label1.Text = string1
-		Me.label4.Text = string1
-		Me.label5.Text = string1
-		Me.label6.Text = string1
-		Me.label7.Text = string1
-		Me.label8.Text = string1
+		Dim obligatoryText As String = "*obligatorisk"
+		Me.label1.Text = obligatoryText
+		Me.label4.Text = obligatoryText
+		Me.label5.Text = obligatoryText
+		Me.label6.Text = obligatoryText
+		Me.label7.Text = obligatoryText
+		Me.label8.Text = obligatoryText
 		' 
 		' panel1
 		' 
@@ -530,8 +530,7 @@ Partial Public Class MakingWorsePanel
 		' These handlers listen to Click rather than CheckedChanged, so they react only to the
 		' user and not to setAnswers. The question is marked answered on every click, even
 		' when the Checked test is false.
-		Dim bvalue As Boolean = True
-		If radioButton11.Checked = bvalue Then
+		If radioButton11.Checked Then
 			tempsit.getExpertData.setAfsAnswer(14, 1)
 		End If
 		' The question must be marked answered before updateColors, because updateColors reads
@@ -544,8 +543,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub radioButton12_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton12.Click
-		Dim bvalue As Boolean = True 
-		If radioButton12.Checked = bvalue Then
+		If radioButton12.Checked Then
 			tempsit.getExpertData.setAfsAnswer(14, 0)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(14)		
@@ -555,8 +553,7 @@ Partial Public Class MakingWorsePanel
 	
 	' Question 2 functions
 	Private Sub radioButton21_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton21.Click
-		Dim bvalue As Boolean = True 
-		If radioButton21.Checked = bvalue Then
+		If radioButton21.Checked Then
 			tempsit.getExpertData.setAfsAnswer(15, 1)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(15)
@@ -564,8 +561,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub radioButton22_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton22.Click
-		Dim bvalue As Boolean = True 
-		If radioButton22.Checked = bvalue Then
+		If radioButton22.Checked Then
 			tempsit.getExpertData.setAfsAnswer(15, 0)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(15)
@@ -574,8 +570,7 @@ Partial Public Class MakingWorsePanel
 	
 	' Question 3 functions
 	Private Sub radioButton31_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton31.Click
-		Dim bvalue As Boolean = True 
-		If radioButton31.Checked = bvalue Then
+		If radioButton31.Checked Then
 			tempsit.getExpertData.setAfsAnswer(16, 1)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(16)
@@ -583,8 +578,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub radioButton32_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton32.Click
-		Dim bvalue As Boolean = True 
-		If radioButton32.Checked = bvalue Then
+		If radioButton32.Checked Then
 			tempsit.getExpertData.setAfsAnswer(16, 0)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(16)
@@ -593,8 +587,7 @@ Partial Public Class MakingWorsePanel
 	
 	' Question 4 functions
 	Private Sub radioButton41_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton41.Click
-		Dim bvalue As Boolean = True 
-		If radioButton41.Checked = bvalue Then
+		If radioButton41.Checked Then
 			tempsit.getExpertData.setAfsAnswer(17, 1)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(17)
@@ -603,8 +596,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub radioButton42_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton42.Click
-		Dim bvalue As Boolean = True 
-		If radioButton42.Checked = bvalue Then
+		If radioButton42.Checked Then
 			tempsit.getExpertData.setAfsAnswer(17, 0)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(17)
@@ -614,8 +606,7 @@ Partial Public Class MakingWorsePanel
 	
 	' Question 5 functions
 	Private Sub radioButton51_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton51.Click
-		Dim bvalue As Boolean = True 
-		If radioButton51.Checked = bvalue Then
+		If radioButton51.Checked Then
 			tempsit.getExpertData.setAfsAnswer(18, 1)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(18)
@@ -624,8 +615,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub radioButton52_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton52.Click
-		Dim bvalue As Boolean = True 
-		If radioButton52.Checked = bvalue Then
+		If radioButton52.Checked Then
 			tempsit.getExpertData.setAfsAnswer(18, 0)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(18)
@@ -635,8 +625,7 @@ Partial Public Class MakingWorsePanel
 	
 	' Question 6 functions
 	Private Sub radioButton61_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton61.Click
-		Dim bvalue As Boolean = True 
-		If radioButton61.Checked = bvalue Then
+		If radioButton61.Checked Then
 			tempsit.getExpertData.setAfsAnswer(19, 1)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(19)
@@ -645,8 +634,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub radioButton62_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton62.Click
-		Dim bvalue As Boolean = True 
-		If radioButton62.Checked = bvalue Then
+		If radioButton62.Checked Then
 			tempsit.getExpertData.setAfsAnswer(19, 0)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(19)
@@ -656,8 +644,7 @@ Partial Public Class MakingWorsePanel
 	
 	'Question 7 functions
 	Private Sub radioButton71_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton71.Click
-		Dim bvalue As Boolean = True 
-		If radioButton71.Checked = bvalue Then
+		If radioButton71.Checked Then
 			tempsit.getExpertData.setAfsAnswer(20, 1)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(20)
@@ -666,8 +653,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub radioButton72_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton72.Click
-		Dim bvalue As Boolean = True 
-		If radioButton72.Checked = bvalue Then
+		If radioButton72.Checked Then
 			tempsit.getExpertData.setAfsAnswer(20, 0)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(20)
@@ -677,8 +663,7 @@ Partial Public Class MakingWorsePanel
 	
 	'Question 8 functions
 	Private Sub radioButton81_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton81.Click
-		Dim bvalue As Boolean = True 
-		If radioButton81.Checked = bvalue Then
+		If radioButton81.Checked Then
 			tempsit.getExpertData.setAfsAnswer(21, 1)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(21)
@@ -687,8 +672,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub radioButton82_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radiobutton82.Click
-		Dim bvalue As Boolean = True 
-		If radioButton82.Checked = bvalue Then
+		If radioButton82.Checked Then
 			tempsit.getExpertData.setAfsAnswer(21, 0)
 		End If
 		tempsit.getExpertData.afsQuestionAnswered(21)
@@ -704,8 +688,7 @@ Partial Public Class MakingWorsePanel
 	''' question.
 	''' </summary>
 	Private Sub setQuestion1
-		Dim bvalue As Boolean = True 	
-		If radioButton11.Checked = bvalue Then
+		If radioButton11.Checked Then
 			Me.textbox1.Visible = True
 			Me.label1.Visible = True
 			Me.radiobutton11.Text = "Ja,"
@@ -717,8 +700,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub setQuestion4
-		Dim bvalue As Boolean = True 	
-		If radioButton41.Checked = bvalue Then
+		If radioButton41.Checked Then
 			Me.textbox4.Visible = True
 			Me.label4.Visible = True
 			radiobutton41.Text = "Ja,"
@@ -730,8 +712,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 
 	Private Sub setQuestion5
-		Dim bvalue As Boolean = True	
-		If radioButton51.Checked = bvalue Then
+		If radioButton51.Checked Then
 			Me.textbox5.Visible = True
 			Me.label5.Visible = True
 			radiobutton51.Text = "Ja,"
@@ -743,8 +724,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub setQuestion6
-		Dim bvalue As Boolean = True	
-		If radioButton61.Checked = bvalue Then
+		If radioButton61.Checked Then
 			Me.textbox6.Visible = True
 			Me.label6.Visible = True
 			radiobutton61.Text = "Ja,"
@@ -756,8 +736,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub setQuestion7
-		Dim bvalue As Boolean = True	
-		If radioButton71.Checked = bvalue Then
+		If radioButton71.Checked Then
 			Me.textbox7.Visible = True
 			Me.label7.Visible = True
 			radiobutton71.Text = "Ja,"
@@ -769,8 +748,7 @@ Partial Public Class MakingWorsePanel
 	End Sub
 	
 	Private Sub setQuestion8
-		Dim bvalue As Boolean = True	
-		If radioButton81.Checked = bvalue Then
+		If radioButton81.Checked Then
 			Me.label8.Visible = True
 			Me.textbox8.Visible = True
 			radiobutton81.Text = "Ja,"
@@ -848,26 +826,25 @@ Partial Public Class MakingWorsePanel
 	''' spaces counts as filled. Unanswered questions do not make this return False.
 	''' </summary>
 	Public Function getIsOk As Boolean
-		Dim bvalue As Boolean = True
 		Dim isOk As Boolean = True
 		' And evaluates both sides, which costs nothing here because both are plain property
 		' reads.
-		If Me.textbox1.Visible = bvalue And Me.textbox1.Text = "" Then
+		If Me.textbox1.Visible And Me.textbox1.Text = "" Then
 			isOk = False
 		End If
-		If Me.textbox4.Visible = bvalue And Me.textbox4.Text = "" Then
+		If Me.textbox4.Visible And Me.textbox4.Text = "" Then
 			isOk = False
 		End If
-		If Me.textbox5.Visible = bvalue And Me.textbox5.Text = "" Then
+		If Me.textbox5.Visible And Me.textbox5.Text = "" Then
 			isOk = False
 		End If
-		If Me.textbox6.Visible = bvalue And Me.textbox6.Text = "" Then
+		If Me.textbox6.Visible And Me.textbox6.Text = "" Then
 			isOk = False
 		End If
-		If Me.textbox7.Visible = bvalue And Me.textbox7.Text = "" Then
+		If Me.textbox7.Visible And Me.textbox7.Text = "" Then
 			isOk = False
 		End If
-		If Me.textbox8.Visible = bvalue And Me.textbox8.Text = "" Then
+		If Me.textbox8.Visible And Me.textbox8.Text = "" Then
 			isOk = False
 		End If
 		Return isOk

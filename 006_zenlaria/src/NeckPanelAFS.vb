@@ -137,7 +137,6 @@ Public Class NeckPanelAFS
 
         Dim mann As Integer = SituationsAndInfoManager.getInstance.getInfo.getAfsAnswer(4)
         Dim arb As Integer
-        Dim expertData As ExpertData = tempsit.getExpertData
 
         ' All three options are always shown. Only the sub-item lines of the chosen option change
         ' from plain labels to checkboxes.

@@ -194,8 +194,8 @@ Public Class OpenPanel
         Dim myreader As New System.IO.StreamReader(myFile, System.Text.Encoding.Unicode)
         While myreader.Peek <> -1
             line = myreader.ReadLine
-            ' Level-0 lines are always shown, whatever was answered. Lines with any other level,
-            ' including 2, are skipped.
+            ' Level-0 lines are always shown, whatever was answered. Level-2 lines, level-3 lines
+            ' without GlobalData.allowFollowing, and levels above 4 are never shown.
             If GlobalData.getNumberOf_(line) = 0 Then
                 returnList.Add(line)
             ElseIf GlobalData.getNumberOf_(line) = 1 Then

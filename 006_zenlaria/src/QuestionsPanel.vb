@@ -226,21 +226,21 @@ Public Class QuestionsPanel
             ' The alternative index is read from one character after "altBox", so codes only match
             ' the box for indices 0 to 9.
             alt = CInt(cb.Name.Substring(6, 1))
-            Dim mult As Integer
+            Dim nextY As Integer
 
             'if there's some following question, and you are allowed, you check the alternative..
             If Not followingQuestions(alt).text = "" And GlobalData.allowFollowing Then
                 If cb.Checked Then
-                    'its y Pos will be two pixels less than the top of the corresponding alternative
-                    mult = CInt(alternativeBoxes(alt).location.Y + alternativeBoxes(alt).size.height + 5)
+                    'its y Pos is 5 pixels below the bottom of the corresponding alternative
+                    nextY = CInt(alternativeBoxes(alt).location.Y + alternativeBoxes(alt).size.height + 5)
                     'adds the addings to the top
                     If alternativeLabels(alt).text = "" Then
                     Else
-                        mult += alternativeLabels(alt).size.height
+                        nextY += alternativeLabels(alt).size.height
                     End If
 
                     'locates it
-                    followingQuestions(alt).Location = New Point(40, mult)
+                    followingQuestions(alt).Location = New Point(40, nextY)
                     Me.Controls.Add(followingQuestions(alt))
                     followingQuestions(alt).show()
 
@@ -248,7 +248,7 @@ Public Class QuestionsPanel
                     ' follow-up box. The unticking branch computes the same sum, so showing and
                     ' then hiding returns everything to its place.
                     Dim y As Integer = followingQuestions(alt).size.height + 5
-                    mult += followingQuestions(alt).size.height + 5
+                    nextY += followingQuestions(alt).size.height + 5
 
                     'put all following alternatives at their right position
                     Dim i As Integer
@@ -261,12 +261,12 @@ Public Class QuestionsPanel
                         RemoveHandler ft.CheckedChanged, AddressOf cb_CheckedChanged
                         AddHandler ft.CheckedChanged, AddressOf cb_CheckedChanged
 
-                        ft.Location = New Point(50, mult)
+                        ft.Location = New Point(50, nextY)
                         Me.Controls.Add(ft)
                         ft.Show()
 
                         y += ft.Size.Height
-                        mult += ft.Size.Height
+                        nextY += ft.Size.Height
                     Next
 
                     'everything beneath (+y) have to be moved.
@@ -441,12 +441,10 @@ Public Class QuestionsPanel
             alternativesChecked = (CType(SituationManager.getInstance.getSituation(), PsychologicalSituation).getAnswers)
         End If
 
-        Dim answer As String
         'goes through all saved answers and checks them
         Dim i As Object
         For i = 0 To alternativesChecked.Count - 1
             Dim j As Integer = CInt(alternativesChecked(CInt(i)))
-            answer += CStr(j) + " "
             ' Codes under 10 are main alternatives. Codes from 100 decode as (code - 100) \ 10 for
             ' the parent and Mod 10 for the follow-up, so 123 ticks follow-up 3 of alternative 2.
             If j < 10 Then

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Public Class ScaleForm
 	Private parentForm As GartedorForm
-	Private bp, bp2 As String
+	Private bp, bodypartTitle As String
 	Private isNew As Boolean
 	Private tempSit As PhysicalSituation
 	Private rightButton As Boolean
@@ -33,40 +33,40 @@ Public Class ScaleForm
 		' These Swedish keys must match the ones buttonClicked mirrors and the ones the calling
 		' form passes; a key that matches nothing shows as raw text.
 		If (bp = "nacke") Then
-			bp2 = Text_.neck
+			bodypartTitle = Text_.neck
 		ElseIf bp = "rygg" Then 
-			bp2 = Text_.back
+			bodypartTitle = Text_.back
 		ElseIf bp = "vänster axel" Then 
-			bp2 = leftText & Text_.shoulder
+			bodypartTitle = leftText & Text_.shoulder
 		ElseIf bp = "höger axel" Then 
-			bp2 = rightText & Text_.shoulder
+			bodypartTitle = rightText & Text_.shoulder
 		ElseIf bp = "vänster armbåge" Then 
-			bp2 = leftText & Text_.elbow
+			bodypartTitle = leftText & Text_.elbow
 		ElseIf bp = "höger armbåge" Then 
-			bp2 = rightText & Text_.elbow
+			bodypartTitle = rightText & Text_.elbow
 		ElseIf bp = "vänster hand" Then 
-			bp2 = leftText & Text_.hand
+			bodypartTitle = leftText & Text_.hand
 		ElseIf bp = "höger hand" Then 
-			bp2 = rightText & Text_.hand
+			bodypartTitle = rightText & Text_.hand
 		ElseIf bp = "nedre rygg" Then 
-			bp2 = Text_.lowerBack
+			bodypartTitle = Text_.lowerBack
 		ElseIf bp = "vänster höft" Then 
-			bp2 = leftText & Text_.hib
+			bodypartTitle = leftText & Text_.hib
 		ElseIf bp = "höger höft" Then 
-			bp2 = rightText & Text_.hib
+			bodypartTitle = rightText & Text_.hib
 		ElseIf bp = "vänster knä" Then 
-			bp2 = leftText & Text_.knee
+			bodypartTitle = leftText & Text_.knee
 		ElseIf bp = "höger knä" Then 
-			bp2 = rightText & Text_.knee
+			bodypartTitle = rightText & Text_.knee
 		ElseIf bp = "vänster fot" Then 
-			bp2 = leftText & Text_.foot
+			bodypartTitle = leftText & Text_.foot
 		ElseIf bp = "höger fot" Then 
-			bp2 = rightText & Text_.foot
+			bodypartTitle = rightText & Text_.foot
 		Else
-			bp2 = bp
+			bodypartTitle = bp
 		End If
 		
-		Me.Text = Text_.degreeOfPain & " " & bp2
+		Me.Text = Text_.degreeOfPain & " " & bodypartTitle
 		Button0.Text = "0 " & Text_.nothingAtAll
 		Button05.Text = "0,5 " & Text_.level05
 		Button1.Text = "1 " & Text_.level1

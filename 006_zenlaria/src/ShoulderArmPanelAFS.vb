@@ -109,11 +109,6 @@ Public Class ShoulderArmPanelAFS
 
     Public Overrides Sub setText()
 
-        Dim situationData As ExpertData
-
-        'Hämta infon från situationen
-        situationData = tempsit.getExpertData()
-
         'Värdet skall tas ifrån Info-klassen
         Dim alternative As Integer = SituationsAndInfoManager.getInstance().getInfo().getAfsAnswer(4)
         Dim pos As Integer

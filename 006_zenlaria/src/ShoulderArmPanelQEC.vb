@@ -51,7 +51,7 @@ Public Class ShoulderArmPanelQEC
         updateColors()
         setSizesAndLocations()
 
-        ' Add the groupboxes to the userControl.
+        ' Add the groupboxes to the tab page.
         Me.Controls.Add(panel1)
         Me.Controls.Add(panel2)
 
