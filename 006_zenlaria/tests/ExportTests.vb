@@ -4,7 +4,7 @@ Public Class ExportTests
     ''' Exports the demo analysis, given a conclusion, with toolbarUp 5 in the mode the menu set; the
     ''' document holds its cover, situations with their pictures, answers and conclusion.
     ''' </summary>
-    Private Shared Sub exportToWord(ByVal form As GartedorForm)
+    Private Shared Sub exportAndCheckWord(ByVal form As GartedorForm)
         SituationsAndInfoManager.getInstance.getInfo.setConclusion(New String() {"Slutsats A"})
         Ui.click(form.toolbarUp, 5)
         form.Close()
@@ -18,21 +18,21 @@ Public Class ExportTests
 
     <Fact>
     Public Sub ExportToWord()
-        exportToWord(Ui.start())
+        exportAndCheckWord(Ui.start())
     End Sub
 
     <Fact>
     Public Sub ExportToWordQEC()
         Dim form = Ui.start()
         form.menuQEC.PerformClick()
-        exportToWord(form)
+        exportAndCheckWord(form)
     End Sub
 
     <Fact>
     Public Sub ExportToWordAFS()
         Dim form = Ui.start()
         form.menuAFS.PerformClick()
-        exportToWord(form)
+        exportAndCheckWord(form)
     End Sub
 
     ''' <summary>The .vid files chosen together give one row per situation under the header row.</summary>

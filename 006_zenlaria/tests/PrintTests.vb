@@ -69,7 +69,7 @@ Public Class PrintTests
         Assert.Equal(pages, answer(Sub() Ui.click(form.toolbarUp, 4)))
         Dim text As String = printed(Sub() Ui.click(form.toolbarUp, 3))
         form.Close()
-        Assert.Equal(pages, text.Split(ChrW(12)).Length - 1)
+        Assert.Equal(pages, text.Split(ControlChars.FormFeed).Length - 1)
         For Each s As String In New String() {"Anna Andersson", "Lyfta låda", "nacke (3)", "Montering", "För hög"}
             Assert.Contains(s, text)
         Next
