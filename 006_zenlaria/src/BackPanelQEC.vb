@@ -250,7 +250,7 @@ Public Class BackPanelQEC
            If radiobutton23.Checked = True Then
                tempsit.getExpertData().setQecAnswer(1, 2)
            End If
-           tempsit.getExpertData().qecQuestionAnswered(2)
+           tempsit.getExpertData().qecQuestionAnswered(1)
            UpdateColors()
        End Sub
 
@@ -259,7 +259,7 @@ Public Class BackPanelQEC
            If radiobutton24.Checked = True Then
                tempsit.getExpertData().setQecAnswer(1, 3)
            End If
-           tempsit.getExpertData().qecQuestionAnswered(2)
+           tempsit.getExpertData().qecQuestionAnswered(1)
            UpdateColors()
        End Sub
 
@@ -268,7 +268,7 @@ Public Class BackPanelQEC
            If radiobutton25.Checked = True Then
                tempsit.getExpertData().setQecAnswer(1, 4)
            End If
-           tempsit.getExpertData().qecQuestionAnswered(2)
+           tempsit.getExpertData().qecQuestionAnswered(1)
            UpdateColors()
        End Sub
 

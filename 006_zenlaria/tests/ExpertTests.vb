@@ -40,7 +40,10 @@ Public Class ExpertTests
     Public Sub qecAnswersUpdateTheScoreAndOkStoresThem()
         Dim form = Ui.start()
         Dim expert = openExpert(form, True)
-        CType(expert.tabControl.TabPages(0), BackPanelQEC).radiobutton13.PerformClick()
+        Dim back = CType(expert.tabControl.TabPages(0), BackPanelQEC)
+        back.radiobutton13.PerformClick()
+        back.radiobutton23.PerformClick()
+        Assert.Equal(Color.Purple, back.radiobutton23.ForeColor)
         CType(expert.tabControl.TabPages(3), NeckPanelQEC).radiobutton13.PerformClick()
         expert.tabControl.SelectedIndex = 4
         Dim scores As String = shown(expert.tabControl.TabPages(4))
