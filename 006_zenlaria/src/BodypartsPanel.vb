@@ -419,6 +419,7 @@ Partial Public Class BodypartsPanel
                 scaleForm.Location = New Point(GlobalData.gartedorFormX + 380, GlobalData.gartedorFormY + 180)
                 ' we open the form as a dialog
                 scaleForm.ShowDialog()
+                scaleForm.Dispose()
                 'when the ScaleForm is closed, we update the panel with the changes that have
                 'occured because of it
                 updatePanel()
