@@ -167,14 +167,15 @@ Public MustInherit Class DiscController
     Public Function openMovieInfo() As MovieInfo
 
         Try
-            Dim str As Stream = File.Open(GlobalData.movieInfoFile, FileMode.Open)
-            Dim formatter As Object = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+            Using str As Stream = File.Open(GlobalData.movieInfoFile, FileMode.Open)
+                Dim formatter As Object = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
 
-            Dim oMovieInfo As MovieInfo = formatter.Deserialize(str)
+                Dim oMovieInfo As MovieInfo = formatter.Deserialize(str)
 
-            str.Close()
+                str.Close()
 
-            Return oMovieInfo
+                Return oMovieInfo
+            End Using
 
         Catch ex As Exception
             Return Nothing
