@@ -10,11 +10,13 @@ Public Class DiscControllerSer : Inherits DiscController
         Dim formatter As Object = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
 
 
-        Dim oSitInfo As SituationAndFilmInfo = formatter.Deserialize(str)
-        SituationsAndInfoManager.getInstance.setInfo(oSitInfo)
-
-
-        str.Close()
+        Dim oSitInfo As SituationAndFilmInfo = Nothing
+        Try
+            oSitInfo = formatter.Deserialize(str)
+            SituationsAndInfoManager.getInstance.setInfo(oSitInfo)
+        Finally
+            str.Close()
+        End Try
         oSitInfo.sort()
         'setup stuff
         Dim newSit As Situation = SituationsAndInfoManager.getInstance.getInfo().setPointer()
