@@ -119,8 +119,10 @@
             Else
                 If situationIndex > sit2.situationIndex Then
                     Return 1
-                Else
+                ElseIf situationIndex < sit2.situationIndex Then
                     Return -1
+                Else
+                    Return 0
                 End If
             End If
         End If
