@@ -564,9 +564,9 @@ Public Class Text_
         extendedA52 = "1-4 h/day?"
         extendedA53 = ">4 h/day?"
 
-        extendedA61 = "<1 h/dag?"
-        extendedA62 = "1-4 h/dag?"
-        extendedA63 = ">4 h/dag?"
+        extendedA61 = "<1 h/day?"
+        extendedA62 = "1-4 h/day?"
+        extendedA63 = ">4 h/day?"
 
         extendedA71 = "Never"
         extendedA72 = "Sometimes"
@@ -645,11 +645,11 @@ Public Class Text_
         backReportA12 = "For stationary tasks, the back is moderately flexed or twisted or side bent."
         backreportA13 = "For stationary tasks, the back is excessively flexed or twisted or side bent."
 
-        shoulderReportA12 = "The shoulder/arm-movements are frequent."
-        shoulderReportA13 = "The shoulder/arm-movements are very frequent."
+        shoulderReportA12 = "When performing the task, the hands are at about chest height."
+        shoulderReportA13 = "When performing the task, the hands are at or above shoulder height."
 
-        shoulderReportA22 = "When performing the task, the hands are at or below waist height."
-        shoulderReportA23 = "When performing the task, the hands are at or below shoulder height."
+        shoulderReportA22 = "The shoulder/arm-movements are frequent."
+        shoulderReportA23 = "The shoulder/arm-movements are very frequent."
 
         handReportA12 = "The task is performed with a deviated or bent wrist."
 
@@ -707,7 +707,7 @@ Public Class Text_
     ''' leaves extendedQ1 and backHead in English while the menus turn French.
     ''' </summary>
     Shared Sub french()
-        background = "wert"
+        background = "Arrière-plan"
         file = "Archive"
         open = "Ouvrir"
         quit = "Quitter"
@@ -831,7 +831,7 @@ Public Class Text_
 
         get_ = "Précédentes"
         printSituation = "Imprimer situation"
-        previewSituation = "Situation précédente"
+        previewSituation = "Aperçu de la situation"
         unsaved = "non enregistré"
 
         new_ = "Nouveau"
@@ -904,7 +904,7 @@ Public Class Text_
         comment = "Kommentar"
         ' Each line in a language sub is an independent field write. Where background sits within
         ' the sub has no effect on the result.
-        background = "wert"
+        background = "Baggrund"
 
         cancel = "Afbryd"
         psychosocialAsWell = "Også psy"
@@ -1038,7 +1038,7 @@ Public Class Text_
     ''' </summary>
     Shared Sub finnish()
         file = "Tiedosto"
-        background = "wert"
+        background = "Tausta"
         open = "Avaa"
         quit = "Lopeta"
         exportToExcel = "Vie MS Exceliin"
@@ -1447,11 +1447,11 @@ Public Class Text_
     Public Shared backReportA12 As String = "Ryggen är något böjd/ vriden eller sidoböjd."
     Public Shared backreportA13 As String = "Ryggen är kraftigt böjd vriden eller sidoböjd."
 
-    Public Shared shoulderReportA12 As String = "Skuldra/arm-rörelserna är frekventa (regelbundna rörelser med pauser."
-    Public Shared shoulderReportA13 As String = "Skuldra/arm-rörelserna är mycket frekventa (näst intill kontinuerligt)."
+    Public Shared shoulderReportA12 As String = "Händerna är i brösthöjd."
+    Public Shared shoulderReportA13 As String = "Händerna är i eller över axelhöjd."
 
-    Public Shared shoulderReportA22 As String = "Händerna är i brösthöjd."
-    Public Shared shoulderReportA23 As String = "Händerna är i eller över axelhöjd."
+    Public Shared shoulderReportA22 As String = "Skuldra/arm-rörelserna är frekventa (regelbundna rörelser med pauser."
+    Public Shared shoulderReportA23 As String = "Skuldra/arm-rörelserna är mycket frekventa (näst intill kontinuerligt)."
 
 
     Public Shared handReportA12 As String = "Momentet utförs med devierad eller böjd handled."

@@ -28,6 +28,23 @@ Public Class ExportTests
         exportAndCheckWord(form)
     End Sub
 
+    ''' <summary>In English the QEC report states the shoulder answers given: hand height, then how frequent.</summary>
+    <Fact>
+    Public Sub ExportToWordQECInEnglish()
+        Dim form = Ui.start()
+        form.menuQEC.PerformClick()
+        form.menuEnglish.PerformClick()
+        Dim expertData = CType(SituationManager.getInstance.getSituation, PhysicalSituation).getExpertData
+        expertData.setQecAnswer(3, 1)
+        expertData.setQecAnswer(4, 2)
+        Ui.click(form.toolbarUp, 5)
+        form.Close()
+        Text_.swedish()
+        Dim rtf As String = File.ReadAllText(OcxStandIns.WordOcx.File)
+        Assert.Contains("the hands are at about chest height.", rtf)
+        Assert.Contains("The shoulder/arm-movements are very frequent.", rtf)
+    End Sub
+
     <Fact>
     Public Sub ExportToWordAFS()
         Dim form = Ui.start()
