@@ -50,10 +50,13 @@ Partial Public Class WordController
 
             insertEmptyLines(2, 12)
 
-            Dim im As Image = New Bitmap(Image.FromFile(GlobalData.vidarlogo2))
+            Dim logo As Image = Image.FromFile(GlobalData.vidarlogo2)
+            Dim im As Image = New Bitmap(logo)
+            logo.Dispose()
             ' InsertPicture takes a file path, so the logo is written to disk before it is
             ' inserted.
             im.Save("/temp2.bmp")
+            im.Dispose()
             If res = 1 Then
 
                 WordOCX.InsertPicture("/temp2.bmp", 50, 60, 240, 180)
