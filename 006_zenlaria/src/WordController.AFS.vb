@@ -86,10 +86,13 @@ Partial Public Class WordController
             ' The logo is rewritten to "/temp2.bmp" because InsertPicture takes a file path. The
             ' path resolves against the root of the current drive. The file is left in place
             ' afterward.
-            im = New Bitmap(Image.FromFile(GlobalData.vidarlogo2))
+            Dim logo As Image = Image.FromFile(GlobalData.vidarlogo2)
+            im = New Bitmap(logo)
+            logo.Dispose()
             ' The .bmp name does not choose the format. Image.Save with only a path writes the
             ' image in its own raw format.
             im.Save("/temp2.bmp")
+            im.Dispose()
             ' In layout 1 the picture is placed at offset 50/60 with no padding. In layout 2 it
             ' goes to 0/0 and is followed by 15 blank size-10 lines before any text. Changing one
             ' branch without the other shifts the text under the pictures differently in the two

@@ -64,8 +64,11 @@ Partial Public Class WordController
             insertEmptyLines(2, 12)
             ' InsertPicture takes a file path, so the logo is first written to disk and then
             ' inserted.
-            Dim im As Image = New Bitmap(Image.FromFile(GlobalData.vidarlogo2))
+            Dim logo As Image = Image.FromFile(GlobalData.vidarlogo2)
+            Dim im As Image = New Bitmap(logo)
+            logo.Dispose()
             im.Save("/temp2.bmp")
+            im.Dispose()
 
             If pages = 1 Then
                 WordOCX.InsertPicture("/temp2.bmp", 50, 60, 240, 180)
