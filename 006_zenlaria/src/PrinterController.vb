@@ -676,6 +676,7 @@ Public Class PrinterController
         Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
         Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
         e.Graphics.DrawImage(logo, logoRect)
+        logo.Dispose()
     End Sub
 
     ''' <summary>
@@ -1047,6 +1048,7 @@ Public Class PrinterController
         Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
         Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
         e.Graphics.DrawImage(logo, logoRect)
+        logo.Dispose()
     End Sub
     ''' <summary>
     ''' Multi-page expert report, one page per call. whatsDone names the page to draw, and each
@@ -1152,6 +1154,7 @@ Public Class PrinterController
             Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
             Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
             e.Graphics.DrawImage(logo, logoRect)
+            logo.Dispose()
 
             '*** Ändring för att filmare vill ha slutsats
 
@@ -1235,6 +1238,7 @@ Public Class PrinterController
             Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
             Dim rec As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
             e.Graphics.DrawImage(img, rec)
+            img.Dispose()
 
             If conclusion.Count > 55 Then
                 extraRows = New ArrayList
@@ -1287,6 +1291,7 @@ Public Class PrinterController
             Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
             Dim rec As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
             e.Graphics.DrawImage(img, rec)
+            img.Dispose()
         ElseIf whatsDone = 4 Then
 
             'Nytt 19980623
@@ -1297,6 +1302,7 @@ Public Class PrinterController
             Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
             Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
             e.Graphics.DrawImage(logo, logoRect)
+            logo.Dispose()
 
             Dim backRectColor As System.Drawing.SolidBrush = New SolidBrush(Color.Red)
             Dim backRectColor2 As System.Drawing.SolidBrush = New SolidBrush(Color.Yellow)
@@ -1891,6 +1897,7 @@ Public Class PrinterController
             Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
             Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
             e.Graphics.DrawImage(logo, logoRect)
+            logo.Dispose()
         End If
 
     End Sub
@@ -1995,6 +2002,7 @@ Public Class PrinterController
         Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
         Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
         e.Graphics.DrawImage(logo, logoRect)
+        logo.Dispose()
 
 
     End Sub
@@ -2153,6 +2161,7 @@ Public Class PrinterController
             Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
             Dim rec As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
             e.Graphics.DrawImage(img, rec)
+            img.Dispose()
 
             If conclusion.Count > 55 Then
                 extraRows = New ArrayList
@@ -2200,6 +2209,7 @@ Public Class PrinterController
             Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
             Dim rec As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
             e.Graphics.DrawImage(img, rec)
+            img.Dispose()
 
 
         ElseIf whatsDone = 1 And sitArray.Count > 0 Then
@@ -2319,6 +2329,7 @@ Public Class PrinterController
         Dim logo As System.Drawing.Image = System.Drawing.Image.FromFile(GlobalData.alilogo)
         Dim logoRect As System.Drawing.Rectangle = New Rectangle(350, 1080, 105, 40)
         e.Graphics.DrawImage(logo, logoRect)
+        logo.Dispose()
 
 
     End Sub
