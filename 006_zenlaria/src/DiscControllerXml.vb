@@ -77,96 +77,99 @@ Public Class DiscControllerXml
         ' reading.
         xtr.XmlResolver = Nothing
         Dim xmlr As XmlReader = xtr
-        Do While xmlr.Read
-            If xmlr.Name = qecmod Then
-                ' Only "1" sets the flag, and any other text leaves it unset. For commentHint,
-                ' anything but "1" sets it to False.
-                If xmlr.ReadElementString = "1" Then
-                    sam.setQECModified()
-                End If
-            ElseIf xmlr.Name = afsmod Then
-                If xmlr.ReadElementString = "1" Then
-                    sam.setAFSModified()
-                End If
-            ElseIf xmlr.Name = commentHint Then
-                If xmlr.ReadElementString = "1" Then
-                    sam.setcommentHint(True)
+        Try
+            Do While xmlr.Read
+                If xmlr.Name = qecmod Then
+                    ' Only "1" sets the flag, and any other text leaves it unset. For commentHint,
+                    ' anything but "1" sets it to False.
+                    If xmlr.ReadElementString = "1" Then
+                        sam.setQECModified()
+                    End If
+                ElseIf xmlr.Name = afsmod Then
+                    If xmlr.ReadElementString = "1" Then
+                        sam.setAFSModified()
+                    End If
+                ElseIf xmlr.Name = commentHint Then
+                    If xmlr.ReadElementString = "1" Then
+                        sam.setcommentHint(True)
 
-                Else
-                    sam.setcommentHint(False)
-                End If
-
-            ElseIf xmlr.Name = infoextended Then
-                ' Each character is the digit answer for the index it sits at, so "301" sets index
-                ' 0 to 3, index 1 to 0 and index 2 to 1. A character that does not convert, or a
-                ' setter that throws, skips only that index.
-                Dim ext As String = xmlr.ReadElementString
-                For i As Integer = 0 To ext.Length - 1
-                    Try
-                        sam.setExtendedAnswer(i, CInt(ext.Substring(i, 1)))
-                    Catch ex As Exception
-
-                    End Try
-                Next
-
-
-            ElseIf xmlr.Name = conclusion Then
-
-
-                sam.setConclusionAsString(xmlr.ReadElementString)
-
-
-            ElseIf xmlr.Name() = movieinfo Then
-                sam.setMovieinfo(readMovieInfo(xmlr))
-
-            ElseIf xmlr.Name() = physicalsituation Then
-                sam.addSit(readPhysicalSituation(xmlr))
-
-            ElseIf xmlr.Name() = psychicsituation Then
-                sam.addSit(readPsychicSituation(xmlr))
-
-            ElseIf xmlr.Name() = filenameTag Then
-                sam.setFileName(xmlr.ReadElementString)
-
-            ElseIf xmlr.Name() = afs Then
-                Dim s As String = xmlr.ReadElementString
-                For i As Integer = 0 To s.Length - 1
-                    Try
-                        sam.setAfsAnswer(i, CInt(s.Substring(i, 1)))
-                    Catch ex As Exception
-
-                    End Try
-                Next
-
-            ElseIf xmlr.Name = analysedAFS Then
-                ' Each digit names one analysed topic, so "25" marks topics 2 and 5. The writer
-                ' only emits 0 to 8, so one digit per topic is enough.
-                Dim s As String = xmlr.ReadElementString
-                For i As Integer = 0 To s.Length - 1
-                    Try
-                        sam.topicAnalysedAFS(CInt(s.Substring(i, 1)))
-                    Catch ex As Exception
-
-                    End Try
-                Next
-
-                'Question answered both for qec and afs, therefore the set method will be the same
-            ElseIf xmlr.Name = answeredAFS Then
-                ' Position i set to "1" marks question i as answered. Any other character leaves
-                ' that question as it was.
-                Dim s As String = xmlr.ReadElementString
-
-                For i As Integer = 0 To s.Length - 1
-                    If s.Substring(i, 1) = "1" Then
-                        sam.afsQuestionAnswered(i)
+                    Else
+                        sam.setcommentHint(False)
                     End If
 
-                Next
+                ElseIf xmlr.Name = infoextended Then
+                    ' Each character is the digit answer for the index it sits at, so "301" sets index
+                    ' 0 to 3, index 1 to 0 and index 2 to 1. A character that does not convert, or a
+                    ' setter that throws, skips only that index.
+                    Dim ext As String = xmlr.ReadElementString
+                    For i As Integer = 0 To ext.Length - 1
+                        Try
+                            sam.setExtendedAnswer(i, CInt(ext.Substring(i, 1)))
+                        Catch ex As Exception
 
-            End If
+                        End Try
+                    Next
 
-        Loop
-        fs.Close()
+
+                ElseIf xmlr.Name = conclusion Then
+
+
+                    sam.setConclusionAsString(xmlr.ReadElementString)
+
+
+                ElseIf xmlr.Name() = movieinfo Then
+                    sam.setMovieinfo(readMovieInfo(xmlr))
+
+                ElseIf xmlr.Name() = physicalsituation Then
+                    sam.addSit(readPhysicalSituation(xmlr))
+
+                ElseIf xmlr.Name() = psychicsituation Then
+                    sam.addSit(readPsychicSituation(xmlr))
+
+                ElseIf xmlr.Name() = filenameTag Then
+                    sam.setFileName(xmlr.ReadElementString)
+
+                ElseIf xmlr.Name() = afs Then
+                    Dim s As String = xmlr.ReadElementString
+                    For i As Integer = 0 To s.Length - 1
+                        Try
+                            sam.setAfsAnswer(i, CInt(s.Substring(i, 1)))
+                        Catch ex As Exception
+
+                        End Try
+                    Next
+
+                ElseIf xmlr.Name = analysedAFS Then
+                    ' Each digit names one analysed topic, so "25" marks topics 2 and 5. The writer
+                    ' only emits 0 to 8, so one digit per topic is enough.
+                    Dim s As String = xmlr.ReadElementString
+                    For i As Integer = 0 To s.Length - 1
+                        Try
+                            sam.topicAnalysedAFS(CInt(s.Substring(i, 1)))
+                        Catch ex As Exception
+
+                        End Try
+                    Next
+
+                    'Question answered both for qec and afs, therefore the set method will be the same
+                ElseIf xmlr.Name = answeredAFS Then
+                    ' Position i set to "1" marks question i as answered. Any other character leaves
+                    ' that question as it was.
+                    Dim s As String = xmlr.ReadElementString
+
+                    For i As Integer = 0 To s.Length - 1
+                        If s.Substring(i, 1) = "1" Then
+                            sam.afsQuestionAnswered(i)
+                        End If
+
+                    Next
+
+                End If
+
+            Loop
+        Finally
+            fs.Close()
+        End Try
         xmlr.Close()
         ' Situations are sorted before setPointer picks the current one, so the choice depends on
         ' the sorted order.
