@@ -1060,14 +1060,14 @@ Public Class GartedorForm
 	End Sub
 
 	''' <summary>
-	''' Yes saves first. Yes and No let the caller go on; Cancel returns False so the caller
-	''' stops.
+	''' Yes saves first and lets the caller go on once saved, so a cancelled save-as stops it. No
+	''' lets the caller go on; Cancel returns False so the caller stops.
 	''' </summary>
 	Private Function wantToSave() As Boolean
 		Dim result As DialogResult = System.Windows.Forms.MessageBox.Show(Text_.doYouWantToSave & "?", Text_.fileNotSaved, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
 		If (result = DialogResult.Yes) Then
 			save()
-			Return True
+			Return GlobalData.isSaved
 		ElseIf (result = DialogResult.No) Then
 			Return True
 		Else

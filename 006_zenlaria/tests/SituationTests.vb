@@ -138,12 +138,14 @@ Public Class SituationTests
         form.Close()
     End Sub
 
-    ' Presses the button with this text in the message box the next call shows (forms left hidden
-    ' by earlier tests, such as the printing progress with its Cancel, are passed by).
-    Private Sub answer(ByVal text As String)
+    ' Presses the button with this text in the message box the next call shows, or in the window
+    ' with the given title (forms left hidden by earlier tests, such as the printing progress with
+    ' its Cancel, are passed by).
+    Private Sub answer(ByVal text As String, Optional ByVal title As String = Nothing)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
+                                   If title IsNot Nothing AndAlso f.Text <> title Then Continue For
                                    For Each c As Control In f.Controls
                                        If TypeOf c Is Button AndAlso c.Visible AndAlso c.Text = text Then t.Stop() : CType(c, Button).PerformClick() : Return
                                    Next
@@ -261,6 +263,11 @@ Public Class SituationTests
         Dim form = Ui.start()
         form.isSaved(False)
         answer("Cancel")
+        form.menuQuit.PerformClick()
+        Assert.False(form.IsDisposed)
+        SituationsAndInfoManager.getInstance.getInfo.setFileName("")
+        answer("Yes")
+        answer("Cancel", Text_.saveGartedorFile)
         form.menuQuit.PerformClick()
         Assert.False(form.IsDisposed)
         answer("No")
