@@ -223,9 +223,8 @@ Public Class QuestionsPanel
         Dim alt As Integer
         'extracts which checkbox was checked/uncheck out of the name of the checkbox
         If cb.Name.Substring(0, 6) = "altBox" Then
-            ' The alternative index is read from one character after "altBox", so codes only match
-            ' the box for indices 0 to 9.
-            alt = CInt(cb.Name.Substring(6, 1))
+            ' The alternative index is read from all the characters after "altBox".
+            alt = CInt(cb.Name.Substring(6))
             Dim nextY As Integer
 
             'if there's some following question, and you are allowed, you check the alternative..
@@ -267,6 +266,15 @@ Public Class QuestionsPanel
 
                         y += ft.Size.Height
                         nextY += ft.Size.Height
+                        ' A follow-up's notes label, where the file gives one, goes under its box.
+                        Dim fl As Label = CType(fAlternativeLabels(alt).item(i), Label)
+                        If fl.Text <> "" Then
+                            fl.Location = New Point(60, nextY)
+                            Me.Controls.Add(fl)
+                            fl.Show()
+                            y += fl.Size.Height
+                            nextY += fl.Size.Height
+                        End If
                     Next
 
                     'everything beneath (+y) have to be moved.
@@ -283,6 +291,10 @@ Public Class QuestionsPanel
                     For i = 0 To fAlternativeBoxes(alt).count - 1
                         fAlternativeBoxes(alt).item(i).hide()
                         y += fAlternativeBoxes(alt).item(i).size.height
+                        If fAlternativeLabels(alt).item(i).text <> "" Then
+                            fAlternativeLabels(alt).item(i).hide()
+                            y += fAlternativeLabels(alt).item(i).size.height
+                        End If
                     Next
 
                     'and everythingbelow goes up.
@@ -291,7 +303,7 @@ Public Class QuestionsPanel
             End If
 
 
-            alt = CInt(cb.Name.Substring(6, 1))
+            alt = CInt(cb.Name.Substring(6))
             ' Membership is toggled instead of read from cb.Checked. This stays correct only while
             ' each Checked change raises exactly one event for this box.
             If alternativesChecked.Contains(alt) Then
@@ -310,10 +322,10 @@ Public Class QuestionsPanel
                 alternativesChecked.Add(alt)
             End If
         Else
-            ' Follow-up boxes are named "folAlt" + position + "alt" + parent index, so character
-            ' 10 is the parent alternative and character 6 the follow-up position. For
+            ' Follow-up boxes are named "folAlt" + position + "alt" + parent index, so the characters
+            ' from 10 on are the parent alternative and character 6 the follow-up position. For
             ' "folAlt3alt2" the code is 100 + 2*10 + 3 = 123, the same encoding setAnswers uses.
-            alt = CInt((100 + CDbl(cb.Name.Substring(10, 1)) * 10 + CDbl(cb.Name.Substring(6, 1))))
+            alt = CInt((100 + CDbl(cb.Name.Substring(10)) * 10 + CDbl(cb.Name.Substring(6, 1))))
 
             If alternativesChecked.Contains(alt) Then
                 alternativesChecked.Remove(alt)
@@ -445,9 +457,9 @@ Public Class QuestionsPanel
         Dim i As Object
         For i = 0 To alternativesChecked.Count - 1
             Dim j As Integer = CInt(alternativesChecked(CInt(i)))
-            ' Codes under 10 are main alternatives. Codes from 100 decode as (code - 100) \ 10 for
+            ' Codes under 100 are main alternatives. Codes from 100 decode as (code - 100) \ 10 for
             ' the parent and Mod 10 for the follow-up, so 123 ticks follow-up 3 of alternative 2.
-            If j < 10 Then
+            If j < 100 Then
 
                 'normal..
                 alternativeBoxes(j).checked = True

@@ -223,6 +223,44 @@ Public Class SituationTests
         Text_.swedish()
     End Sub
 
+    ''' <summary>
+    ''' A questionnaire of the analysis's own, beside its file, with more than ten alternatives and a
+    ''' note under a follow-up alternative.
+    ''' </summary>
+    <Fact>
+    Public Sub OwnQuestionnaireWithElevenAlternativesAndFollowUpNotes()
+        Dim lines As New ArrayList From {"Which?"}
+        For i As Integer = 0 To 10
+            lines.Add(" A" & i)
+        Next
+        lines.AddRange(New String() {"   How often?", "    Daily", "     every shift"})
+        File.WriteAllLines("own.txt", CType(lines.ToArray(GetType(String)), String()), System.Text.Encoding.Unicode)
+        Dim form = Ui.start()
+        SituationsAndInfoManager.getInstance.getInfo.setFileName(Path.GetFullPath("own.vid"))
+        Ui.click(form.toolbarLeft, 0)
+        Ui.click(form.toolbarDown, 11)
+        Dim psy = CType(form.Panel1.Controls(0), PsychicSituationPanel)
+        Dim q = CType(psy.Controls(psy.Controls.Count - 1), QuestionsPanel)
+        CType(q.Controls("altBox10"), CheckBox).Checked = True
+        Dim daily = CType(q.Controls("folAlt0alt10"), CheckBox)
+        Assert.True(daily.Visible)
+        Dim note As Control = Nothing
+        For Each c As Control In q.Controls
+            If c.Text = "(every shift)" Then note = c
+        Next
+        Assert.True(note IsNot Nothing AndAlso note.Visible AndAlso note.Top >= daily.Bottom)
+        Assert.True(q.Controls("altBox11").Top > note.Top)
+        daily.Checked = True
+        CType(q.Controls("altBox11"), CheckBox).Checked = True
+        psy.workMomentComboBox.Text = "Call"
+        psy.okButton.PerformClick()
+        Assert.Equal(New Object() {10, 200, 11}, CType(SituationManager.getInstance.getSituation, PsychologicalSituation).getAnswers.ToArray)
+        form.editSituation()
+        q = CType(form.Panel1.Controls(0).Controls(form.Panel1.Controls(0).Controls.Count - 1), QuestionsPanel)
+        Assert.True(CType(q.Controls("folAlt0alt10"), CheckBox).Checked And CType(q.Controls("altBox11"), CheckBox).Checked)
+        form.Close()
+    End Sub
+
     <Fact>
     Public Sub EditAndDeleteFromTheOpenView()
         Dim form = Ui.start()
