@@ -101,6 +101,16 @@ Public Class PrinterController
         page = page + 1
     End Sub
     ''' <summary>
+    ''' Each run of the document, the preview's or a print started after it, starts again from the
+    ''' cover page and the first situation.
+    ''' </summary>
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument1.BeginPrint
+        whatsDone = 0
+        pageIndex = 0
+        page = 0
+    End Sub
+
+    ''' <summary>
     ''' Collects the film's situations and then prints (print = True, after the printer dialog) or
     ''' opens the preview. Sorting first fixes the order shared by sitArray, physSits and psySits.
     ''' </summary>
@@ -1100,6 +1110,8 @@ Public Class PrinterController
                 While Background.Length > t2 - 1
                     temp = Background.Substring(0, t2)
                     cut = temp.LastIndexOf(" "c)
+                    ' A row with no space after its start is cut at t2 - 1 characters.
+                    If cut <= 0 Then cut = t2 - 1
                     temp2 = temp.Substring(0, cut)
                     BgRows.Add(temp2)
                     Background = Background.Substring(cut, Background.Length - cut)
@@ -1211,6 +1223,8 @@ Public Class PrinterController
                 While cFirst.Length > t - 1
                     cSecond = cFirst.Substring(0, t)
                     cSpace = cSecond.LastIndexOf(" "c)
+                    ' A row with no space after its start is cut at t - 1 characters.
+                    If cSpace <= 0 Then cSpace = t - 1
                     cSecond = cSecond.Substring(0, cSpace)
                     If cSecond.Length > 0 Then
                         If cSecond.Substring(0, 1) = " " Then
@@ -1828,7 +1842,8 @@ Public Class PrinterController
                 e.HasMorePages = True
                 pageIndex = pageIndex + 1
             End If
-        ElseIf whatsDone = 2 And psySits.Count > pageIndex Then
+        ElseIf (whatsDone = 2 Or physSits.Count = 0) And psySits.Count > pageIndex Then
+            ' With no physical situation, state 1 goes straight to the psychological pages.
             e.Graphics.DrawLine(drawpen, 50, 1060, 770, 1060)
             Dim j As Integer
             ' Two psychological situations per page, j = 0 at the top and j = 1 at the bottom, 490
@@ -2052,6 +2067,8 @@ Public Class PrinterController
                 While Background.Length > t2 - 1
                     temp = Background.Substring(0, t2)
                     cut = temp.LastIndexOf(" "c)
+                    ' A row with no space after its start is cut at t2 - 1 characters.
+                    If cut <= 0 Then cut = t2 - 1
                     temp2 = temp.Substring(0, cut)
                     BgRows.Add(temp2)
                     Background = Background.Substring(cut, Background.Length - cut)
@@ -2136,6 +2153,8 @@ Public Class PrinterController
                 While cFirst.Length > t - 1
                     cSecond = cFirst.Substring(0, t)
                     cSpace = cSecond.LastIndexOf(" "c)
+                    ' A row with no space after its start is cut at t - 1 characters.
+                    If cSpace <= 0 Then cSpace = t - 1
                     cSecond = cSecond.Substring(0, cSpace)
                     If cSecond.Length > 0 Then
                         If cSecond.Substring(0, 1) = " " Then
@@ -2357,12 +2376,12 @@ Public Class PrinterController
 
                 ' The cut is made at the last space inside the first width characters, so a row
                 ' holds at most width - 1 characters. The space stays at the front of the
-                ' remainder, so continued rows begin with a space. Each window needs a space after
-                ' position 0. With none, LastIndexOf returns -1 and Substring throws. With the
-                ' only space at 0, the text does not get shorter.
+                ' remainder, so continued rows begin with a space. A window with no space after
+                ' position 0 is cut at width - 1 characters.
                 While Background.Length > width - 1
                     temp = Background.Substring(0, width)
                     cut = temp.LastIndexOf(" "c)
+                    If cut <= 0 Then cut = width - 1
                     temp2 = temp.Substring(0, cut)
                     BgRows.Add(temp2)
                     Background = Background.Substring(cut, Background.Length - cut)

@@ -6,9 +6,12 @@ Public Class PrintTests
 
     ''' <summary>
     ''' Does what the user does while the printer dialog or the preview is up: OK in the printer
-    ''' dialog; the preview is closed once it has drawn its pages, whose number this returns.
+    ''' dialog; the preview is closed once it has drawn its pages, whose number this returns, after
+    ''' its document is printed where fromThePreview is set, as the preview's print button does
+    ''' once the preview has put the printer's controller back (Mono's button prints nothing, and
+    ''' its preview keeps its own controller).
     ''' </summary>
-    Private Shared Function answer(ByVal act As Action) As Integer
+    Private Shared Function answer(ByVal act As Action, Optional ByVal fromThePreview As Boolean = False) As Integer
         Dim pages As Integer = -1
         Dim timer As New Timer()
         timer.Interval = 300
@@ -18,6 +21,11 @@ Public Class PrintTests
                                            Dim infos = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(CType(f, PrintPreviewDialog).PrintPreviewControl)
                                            If infos IsNot Nothing Then
                                                pages = infos.Length
+                                               If fromThePreview Then
+                                                   Dim document = CType(f, PrintPreviewDialog).Document
+                                                   document.PrintController = New Drawing.Printing.StandardPrintController()
+                                                   document.Print()
+                                               End If
                                                f.Close()
                                            End If
                                            Exit For
@@ -34,11 +42,11 @@ Public Class PrintTests
     End Function
 
     ''' <summary>Prints through the printer dialog and returns the text of the new PDF, pages parted by form feeds.</summary>
-    Private Shared Function printed(ByVal act As Action) As String
+    Private Shared Function printed(ByVal act As Action, Optional ByVal fromThePreview As Boolean = False) As String
         Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Directory.CreateDirectory(folder)
         Dim before As New ArrayList(Directory.GetFiles(folder))
-        answer(act)
+        answer(act, fromThePreview)
         For i As Integer = 1 To 100
             Ui.wait(200)
             For Each pdf As String In Directory.GetFiles(folder)
@@ -88,6 +96,38 @@ Public Class PrintTests
         form.Close()
         Assert.Contains(If(physical, "nacke (3)", "För hög"), text)
         Assert.Equal(mode > 0 And physical, text.Contains(Text_.expertHead1))
+    End Sub
+
+    <Fact>
+    Public Sub printingFromThePreviewGivesTheWholeAnalysis()
+        Dim form = start(0)
+        Dim text As String = printed(Sub() Ui.click(form.toolbarUp, 4), True)
+        form.Close()
+        Assert.Equal(3, text.Split(ControlChars.FormFeed).Length - 1)
+        Assert.Contains("Anna Andersson", text)
+    End Sub
+
+    <Fact>
+    Public Sub anExpertReportOfPsychosocialSituationsOnlyPrintsThem()
+        Dim form = start(1)
+        SituationsAndInfoManager.getInstance.getInfo.getSits.RemoveAt(0)
+        Dim text As String = printed(Sub() Ui.click(form.toolbarUp, 3))
+        form.Close()
+        Assert.Contains("För hög", text)
+    End Sub
+
+    ''' <summary>A comment and a background each with a run of characters longer than a printed row.</summary>
+    <Fact>
+    Public Sub longUnbrokenTextIsPrintedInRows()
+        Dim form = start(0)
+        Dim run As New String("x"c, 150)
+        SituationManager.getInstance.getSituation.setComment(New String() {run})
+        SituationsAndInfoManager.getInstance.getInfo.getMovieInfo.setComment(run)
+        Dim situation As String = printed(Sub() form.menuPrintSituation.PerformClick())
+        Dim analysis As String = printed(Sub() Ui.click(form.toolbarUp, 3))
+        form.Close()
+        Assert.Equal(1, situation.Split(ControlChars.FormFeed).Length - 1)
+        Assert.Equal(3, analysis.Split(ControlChars.FormFeed).Length - 1)
     End Sub
 
     ''' <summary>
