@@ -83,24 +83,23 @@ Partial Public Class WordController
             insertEmptyLines(2, 12)
 
 
-            ' The logo is rewritten to "/temp2.bmp" because InsertPicture takes a file path. The
-            ' path resolves against the root of the current drive. The file is left in place
-            ' afterward.
+            ' The logo is rewritten to logoFile because InsertPicture takes a file path. The file
+            ' is left in place afterward.
             Dim logo As Image = Image.FromFile(GlobalData.vidarlogo2)
             im = New Bitmap(logo)
             logo.Dispose()
             ' The .bmp name does not choose the format. Image.Save with only a path writes the
             ' image in its own raw format.
-            im.Save("/temp2.bmp")
+            im.Save(logoFile)
             im.Dispose()
             ' In layout 1 the picture is placed at offset 50/60 with no padding. In layout 2 it
             ' goes to 0/0 and is followed by 15 blank size-10 lines before any text. Changing one
             ' branch without the other shifts the text under the pictures differently in the two
             ' modes.
             If sys = 1 Then
-                WordOCX.InsertPicture("/temp2.bmp", 50, 60, 240, 180)
+                WordOCX.InsertPicture(logoFile, 50, 60, 240, 180)
             Else
-                WordOCX.InsertPicture("/temp2.bmp", 0, 0, 240, 180)
+                WordOCX.InsertPicture(logoFile, 0, 0, 240, 180)
                 insertEmptyLines(15, 10)
 
             End If
@@ -534,20 +533,20 @@ Partial Public Class WordController
                 ' getImage is read for every situation, so each situation must supply an image for
                 ' Save to work.
                 img = physSits(sit).getImage()
-                ' Every situation picture goes through the same "/temp.bmp" path, so each Save
+                ' Every situation picture goes through the same pictureFile path, so each Save
                 ' overwrites the previous one.
-                img.Save("/temp.bmp")
+                img.Save(pictureFile)
                 If sys = 1 Then
-                    WordOCX.InsertPicture("/temp.bmp", 50, 60, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 50, 60, 240, 180)
                 Else
-                    WordOCX.InsertPicture("/temp.bmp", 0, 0, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 0, 0, 240, 180)
                     insertEmptyLines(15, 10)
 
                 End If
                 ' The file is deleted straight after insertion. InsertPicture must therefore have
                 ' finished reading it by the time it returns, or the picture would be lost.
-                If System.IO.File.Exists("/temp.bmp") Then
-                    System.IO.File.Delete("/temp.bmp")
+                If System.IO.File.Exists(pictureFile) Then
+                    System.IO.File.Delete(pictureFile)
                 End If
                 WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                 WordOCX.TextToWord(physSits(sit).getname, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
@@ -831,16 +830,16 @@ Partial Public Class WordController
             ' physical ones, then lists only the questionnaire lines that were answered.
             For sit = 0 To psySits.Count - 1
                 img = psySits(sit).getImage()
-                img.Save("/temp.bmp")
+                img.Save(pictureFile)
                 If sys = 1 Then
-                    WordOCX.InsertPicture("/temp.bmp", 50, 60, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 50, 60, 240, 180)
                 Else
-                    WordOCX.InsertPicture("/temp.bmp", 0, 0, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 0, 0, 240, 180)
                     insertEmptyLines(15, 10)
 
                 End If
-                If System.IO.File.Exists("/temp.bmp") Then
-                    System.IO.File.Delete("/temp.bmp")
+                If System.IO.File.Exists(pictureFile) Then
+                    System.IO.File.Delete(pictureFile)
                 End If
                 WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                 WordOCX.TextToWord(psySits(sit).getname, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)

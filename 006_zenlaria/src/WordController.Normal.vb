@@ -55,13 +55,13 @@ Partial Public Class WordController
             logo.Dispose()
             ' InsertPicture takes a file path, so the logo is written to disk before it is
             ' inserted.
-            im.Save("/temp2.bmp")
+            im.Save(logoFile)
             im.Dispose()
             If res = 1 Then
 
-                WordOCX.InsertPicture("/temp2.bmp", 50, 60, 240, 180)
+                WordOCX.InsertPicture(logoFile, 50, 60, 240, 180)
             Else
-                WordOCX.InsertPicture("/temp2.bmp", 0, 0, 240, 180)
+                WordOCX.InsertPicture(logoFile, 0, 0, 240, 180)
                 insertEmptyLines(15, 10)
             End If
             insertEmptyLines(2, 10)
@@ -176,19 +176,19 @@ Partial Public Class WordController
                 Dim im1 As Image = sits(i).getImage()
                 ' Every situation image reuses the same temporary path, and the file is removed
                 ' right after insertion, so the next save starts fresh.
-                im1.Save("/temp.bmp")
+                im1.Save(pictureFile)
                 If res = 1 Then
                     If linb Then
-                        WordOCX.InsertPicture("/temp.bmp", 50, 60, 240, 180)
+                        WordOCX.InsertPicture(pictureFile, 50, 60, 240, 180)
                     Else
-                        WordOCX.InsertPicture("/temp.bmp", 50, 430, 240, 180)
+                        WordOCX.InsertPicture(pictureFile, 50, 430, 240, 180)
                     End If
                 Else
-                    WordOCX.InsertPicture("/temp.bmp", 0, 0, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 0, 0, 240, 180)
                     insertEmptyLines(15, 10)
                 End If
-                If (IO.File.Exists("/temp.bmp")) Then
-                    IO.File.Delete("/temp.bmp")
+                If (IO.File.Exists(pictureFile)) Then
+                    IO.File.Delete(pictureFile)
                 End If
 
 

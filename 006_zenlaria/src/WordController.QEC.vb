@@ -67,13 +67,13 @@ Partial Public Class WordController
             Dim logo As Image = Image.FromFile(GlobalData.vidarlogo2)
             Dim im As Image = New Bitmap(logo)
             logo.Dispose()
-            im.Save("/temp2.bmp")
+            im.Save(logoFile)
             im.Dispose()
 
             If pages = 1 Then
-                WordOCX.InsertPicture("/temp2.bmp", 50, 60, 240, 180)
+                WordOCX.InsertPicture(logoFile, 50, 60, 240, 180)
             Else
-                WordOCX.InsertPicture("/temp2.bmp", 0, 0, 240, 180)
+                WordOCX.InsertPicture(logoFile, 0, 0, 240, 180)
                 insertEmptyLines(15, 10)
             End If
             insertEmptyLines(2, 10)
@@ -135,19 +135,19 @@ Partial Public Class WordController
             For i = 0 To ps.Count - 1
                 ' getImage must return an Image, or the cast throws.
                 Dim bmp As Image = CType(ps(i).getImage(), Image)
-                ' Every situation reuses the same /temp.bmp path. The file is removed after
+                ' Every situation reuses the same pictureFile path. The file is removed after
                 ' insertion, so the next situation always writes a new one.
-                bmp.Save("/temp.bmp")
+                bmp.Save(pictureFile)
 
                 If pages = 1 Then
-                    WordOCX.InsertPicture("/temp.bmp", 50, 60, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 50, 60, 240, 180)
 
                 Else
-                    WordOCX.InsertPicture("/temp.bmp", 0, 0, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 0, 0, 240, 180)
                     insertEmptyLines(15, 10)
                 End If
-                If File.Exists("/temp.bmp") Then
-                    File.Delete("/temp.bmp")
+                If File.Exists(pictureFile) Then
+                    File.Delete(pictureFile)
                 End If
                 WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
                 WordOCX.TextToWord(ps(i).getname(), False, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)
@@ -420,16 +420,16 @@ Partial Public Class WordController
 
             For i = 0 To ms.Count - 1
                 Dim bmp As Image = CType(ms(i).getImage(), Image)
-                bmp.Save("/temp.bmp")
+                bmp.Save(pictureFile)
                 If pages = 1 Then
 
-                    WordOCX.InsertPicture("/temp.bmp", 50, 60, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 50, 60, 240, 180)
                 Else
-                    WordOCX.InsertPicture("/temp.bmp", 0, 0, 240, 180)
+                    WordOCX.InsertPicture(pictureFile, 0, 0, 240, 180)
                     insertEmptyLines(15, 10)
                 End If
-                If File.Exists("/temp.bmp") Then
-                    File.Delete("/temp.bmp")
+                If File.Exists(pictureFile) Then
+                    File.Delete(pictureFile)
                 End If
 
                 WordOCX.TextToWord(Text_.workMoment, True, "Times New Roman", 10, 0, ParagraphAlignType.wdoAlignParagraphCenter, ColorType.wdoColorBlack, False, False, AnimationType.wdoAnimationNone, False, False, False, False, InsertionPointType.wdoEndofDoc)

@@ -29,6 +29,12 @@ Partial Public Class WordController
     'It can be modified using the Windows Form Designer.
     'Do not modify it using the code editor.
     Friend WithEvents WordOCX As AxWord_OCX.AxWordOCX
+    ''' <summary>
+    ''' InsertPicture takes a file path, so each picture and the logo are written to these files
+    ''' first. They lie in the user's temporary folder, which a standard user can write to.
+    ''' </summary>
+    Private Shared ReadOnly pictureFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "temp.bmp")
+    Private Shared ReadOnly logoFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "temp2.bmp")
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(WordController))
         Me.WordOCX = New AxWord_OCX.AxWordOCX
