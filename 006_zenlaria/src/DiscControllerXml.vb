@@ -403,7 +403,11 @@ Public Class DiscControllerXml
         tw.Close()
         fs.Close()
         fs = New FileStream(GlobalData.tempImage, FileMode.Open)
-        Dim img As Image = Image.FromStream(fs)
+        ' An image read from a stream needs the stream for as long as it lives, so a copy that
+        ' needs none is kept and the file is closed.
+        Dim loaded As Image = Image.FromStream(fs)
+        Dim img As Image = New Bitmap(loaded)
+        loaded.Dispose()
         fs.Close()
 
         Return img
