@@ -8,7 +8,7 @@ Public Class DiscControllerSer : Inherits DiscController
 
         Dim str As Stream = File.Open(fileName, FileMode.Open)
         Dim formatter As Object = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-
+        formatter.Binder = New SavedTypesBinder()
 
         Dim oSitInfo As SituationAndFilmInfo = Nothing
         Try
@@ -42,5 +42,22 @@ Public Class DiscControllerSer : Inherits DiscController
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Binds only the types a saved analysis holds: the program's own, ArrayList and Bitmap. Any
+    ''' other type that a file names is refused, so opening a file cannot make the formatter
+    ''' build it.
+    ''' </summary>
+    Private Class SavedTypesBinder : Inherits Runtime.Serialization.SerializationBinder
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim t As Type = GetType(SituationAndFilmInfo).Assembly.GetType(typeName)
+            If typeName = GetType(ArrayList).FullName Then t = GetType(ArrayList)
+            If typeName = GetType(Bitmap).FullName Then t = GetType(Bitmap)
+            If t Is Nothing Then
+                Throw New Runtime.Serialization.SerializationException(typeName)
+            End If
+            Return t
+        End Function
+    End Class
 
 End Class
