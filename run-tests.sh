@@ -11,7 +11,7 @@ fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 cd 006_zenlaria/tests/bin/Debug/net48
 set +e
-# A UTF-8 locale, as a desktop has (without one, Mono writes the analysis files in ASCII). A run
+# A UTF-8 locale, as a desktop has (the print tests read pdftotext's UTF-8 output in it). A run
 # that hangs on a dialog prints Mono's thread dump (SIGQUIT) and is stopped.
 export LC_ALL=C.UTF-8
 MONO_IOMAP=all xvfb-run -a timeout -s QUIT -k 20 1200 mono "$runner" zenlaria.Tests.dll -parallel none -noshadow | tee /tmp/zenlaria-tests.log

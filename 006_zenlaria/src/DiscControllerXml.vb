@@ -501,7 +501,9 @@ Public Class DiscControllerXml
         ' File.Create replaces any existing file at that path.
         Dim fs As FileStream = File.Create(si.getFileName)
 
-        Dim tw As New XmlTextWriter(fs, System.Text.Encoding.Default)
+        ' UTF-8 carries every character of the text-encoded pictures whatever the machine's code
+        ' page; the file declares it, so the reader reads files of either encoding.
+        Dim tw As New XmlTextWriter(fs, System.Text.Encoding.UTF8)
 
 
         ' Indented output puts a whitespace node after every element. The readers call Read after
