@@ -265,7 +265,7 @@ Public Class DiscControllerXml
     Private Function readBodypart(ByRef reader As XmlReader) As Bodypart
         Dim bp As Bodypart
         Dim bpn As String
-        Dim pain As Integer
+        Dim pain As Double
         While reader.Read
             If reader.Name() = strain Then
                 ' The Bodypart is built at the closing tag, so child order does not matter. A
@@ -277,7 +277,7 @@ Public Class DiscControllerXml
                 bpn = reader.ReadElementString
 
             ElseIf reader.Name() = Me.pain Then
-                pain = CInt(reader.ReadElementString)
+                pain = CDbl(reader.ReadElementString)
             End If
 
         End While
@@ -473,6 +473,8 @@ Public Class DiscControllerXml
     ''' </summary>
     Private Function readComment(ByRef reader As XmlReader) As String()
 
+        ' A comment of no rows is written as an empty element, which has no closing tag.
+        If reader.IsEmptyElement Then Return New String() {}
         Dim al As Object = New ArrayList
         While reader.Read
             If reader.Name = comment Then
@@ -560,13 +562,13 @@ Public Class DiscControllerXml
 
         Dim scon As String = ""
 
-        ' Each conclusion part is followed by "*".
+        ' Conclusion parts are joined with "*", as setConclusionAsString splits them.
         For i As Integer = 0 To si.getConclusion.Length - 1
 
             scon += (si.getConclusion(i) & "*")
         Next
         If scon.Length > 0 Then
-            scon.Substring(0, scon.Length - 1)
+            scon = scon.Substring(0, scon.Length - 1)
         End If
         tw.WriteElementString(conclusion, scon)
 

@@ -25,6 +25,7 @@ Public Class SituationTests
         img.SetPixel(2, 3, Color.Red)
         phys.setImage(img)
         phys.addBodypart(New Bodypart(Bodypart.NECK, 10))
+        phys.addBodypart(New Bodypart(Bodypart.LOWER_BACK, 0.5))
         phys.setFilmSeq(filmSeqOfAllBytes())
         info.addSit(phys)
         Dim psy As New PsychologicalSituation
@@ -33,7 +34,9 @@ Public Class SituationTests
         psy.setImage(New Bitmap(8, 6))
         psy.setAnswer(2)
         psy.setAnswer(5)
+        psy.setComment(New String() {})
         info.addSit(psy)
+        info.setConclusion(New String() {"first", "second"})
         info.setFileName(Path.GetFullPath("saved.vid"))
         DiscManager.getInstance.getDiscController.saveInfo()
 
@@ -49,10 +52,13 @@ Public Class SituationTests
         Assert.Equal(New String() {"one", "two"}, p.getComment)
         Assert.Equal(Bodypart.NECK, p.getBodypartAt(0))
         Assert.Equal(10.0, p.getBodypartPainAt(0))
+        Assert.Equal(0.5, p.getBodypartPainAt(1))
+        Assert.Equal(New String() {"first", "second"}, info.getConclusion)
         Assert.Equal(Color.Red.ToArgb, CType(p.getImage, Bitmap).GetPixel(2, 3).ToArgb)
         Assert.Equal(File.ReadAllBytes("seq.avi"), System.Text.Encoding.GetEncoding(1252).GetBytes(p.getFilmSeq))
         Dim q As PsychologicalSituation = info.getSits(1)
         Assert.Equal(New Object() {2, 5}, q.getAnswers.ToArray)
+        Assert.Empty(q.getComment)
         Assert.False(q.hasFilmSeq)
     End Sub
 
