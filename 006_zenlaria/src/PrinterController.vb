@@ -490,9 +490,9 @@ Public Class PrinterController
             End If
         End If
 
-        ' Only answers 4 and 5 open this section. Answers 28 and 29 are drawn inside it, so they
-        ' show only when 4 or 5 is also non-zero.
-        If (expData.getAfsAnswer(4) <> 0 Or expData.getAfsAnswer(5) <> 0) Then
+        ' Any of the two-hand answers 4 and 5 and the one-hand answers 28 and 29 opens this
+        ' section.
+        If (expData.getAfsAnswer(4) <> 0 Or expData.getAfsAnswer(5) <> 0 Or expData.getAfsAnswer(28) <> 0 Or expData.getAfsAnswer(29) <> 0) Then
             column = column + 5
             e.Graphics.DrawString("Skjuta/dra", printFont1, Brushes.Black, 50, column)
             column = column + 20
@@ -1877,9 +1877,9 @@ Public Class PrinterController
                 ' When the answers took more than 7 lines, the comment block moves to x 360 beside
                 ' them instead of below.
                 If numberOfLines > 7 Then
-                    e.Graphics.DrawString(Text_.comment, printFont1, Brushes.Black, 360, 360 + j * 490)
+                    e.Graphics.DrawString(Text_.comment, printFont1, Brushes.Black, 360, 390 + j * 490)
                 Else
-                    e.Graphics.DrawString(Text_.comment, printFont1, Brushes.Black, 50, 360 + j * 490)
+                    e.Graphics.DrawString(Text_.comment, printFont1, Brushes.Black, 50, 390 + j * 490)
                 End If
 
                 Dim commentrows As ArrayList = Me.setCommentRows(CType(psySits.Item(pageIndex + j), Situation), 100)
@@ -1887,9 +1887,9 @@ Public Class PrinterController
                 Dim cc As Integer
                 For cc = 0 To commentrows.Count - 1
                     If numberOfLines > 7 Then
-                        e.Graphics.DrawString(commentrows.Item(cc), printFont2, Brushes.Black, 370, 380 + cc * 20 + 490 * j)
+                        e.Graphics.DrawString(commentrows.Item(cc), printFont2, Brushes.Black, 370, 410 + cc * 20 + 490 * j)
                     Else
-                        e.Graphics.DrawString(commentrows.Item(cc), printFont2, Brushes.Black, 60, 380 + cc * 20 + 490 * j)
+                        e.Graphics.DrawString(commentrows.Item(cc), printFont2, Brushes.Black, 60, 410 + cc * 20 + 490 * j)
                     End If
                 Next
 

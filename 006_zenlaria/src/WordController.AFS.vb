@@ -150,12 +150,16 @@ Partial Public Class WordController
             ' follows.
             WordOCX.InsertPageBreak()
             ' The whole shift-wide AFS page, including the repetitive-work and control sections
-            ' below, is written only when at least one of the four body-region ratings in indices
-            ' 0 to 3 is nonzero. Nonzero values in indices 5 to 8 alone do not bring it out.
+            ' below, is written when any of the body-region ratings in indices 0 to 3 or the
+            ' ratings in indices 5 to 8 is nonzero.
             If info.getAfsAnswer(0) = 0 And _
             info.getAfsAnswer(1) = 0 And _
             info.getAfsAnswer(2) = 0 And _
-            info.getAfsAnswer(3) = 0 Then
+            info.getAfsAnswer(3) = 0 And _
+            info.getAfsAnswer(5) = 0 And _
+            info.getAfsAnswer(6) = 0 And _
+            info.getAfsAnswer(7) = 0 And _
+            info.getAfsAnswer(8) = 0 Then
 
             Else
                 WordOCX.TextToWord("Gult och rött enligt AFS 1998:1 som gäller hela arbetsskiftet", True, "Times New Roman", 14, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
@@ -507,7 +511,7 @@ Partial Public Class WordController
                         WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                 End If
-                ' The page break sits inside the Else, so when no region is rated, the situations
+                ' The page break sits inside the Else, so when nothing on it is rated, the situations
                 ' follow the conclusion page with no empty AFS page in between.
                 WordOCX.InsertPageBreak()
             End If
@@ -689,9 +693,8 @@ Partial Public Class WordController
                     End If
                 End If
                 ' Indices 4 and 5 carry one pair of push/pull force ratings and indices 28 and 29
-                ' another pair with lower limits. Only 4 and 5 open the block. A situation with
-                ' only 28 or 29 nonzero gets no "Skjuta/dra" heading and none of those lines.
-                If expDat.getAfsAnswer(4) <> 0 Or expDat.getAfsAnswer(5) <> 0 Then
+                ' another pair, for one hand, with lower limits. Any of them opens the block.
+                If expDat.getAfsAnswer(4) <> 0 Or expDat.getAfsAnswer(5) <> 0 Or expDat.getAfsAnswer(28) <> 0 Or expDat.getAfsAnswer(29) <> 0 Then
                     WordOCX.TextToWord("Skjuta/dra", True, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     If expDat.getAfsAnswer(4) = 1 Then
                         line = "Gult: Kraften vid igångsättandet är 150-300 N."
@@ -711,17 +714,17 @@ Partial Public Class WordController
                     ' 150/300 N for starting force, and 75/150 N against 100/200 N for continuous
                     ' force. They print in the same block, after the 4/5 lines.
                     If expDat.getAfsAnswer(28) = 1 Then
-                        line = "Gult: Kraften vid igångsättandet är 100-200 N."
+                        line = "Gult: Kraften vid igångsättandet är 100-200 N vid enhandshantering."
                         WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(28) = 2 Then
-                        line = "Rött: Kraften vid igångsättandet är >200 N."
+                        line = "Rött: Kraften vid igångsättandet är >200 N vid enhandshantering."
                         WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                     If expDat.getAfsAnswer(29) = 1 Then
-                        line = "Gult: Den kontinuerliga kraften är 75-150 N."
+                        line = "Gult: Den kontinuerliga kraften är 75-150 N vid enhandshantering."
                         WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     ElseIf expDat.getAfsAnswer(29) = 2 Then
-                        line = "Rött: Den kontinuerliga kraften är >150 N."
+                        line = "Rött: Den kontinuerliga kraften är >150 N vid enhandshantering."
                         WordOCX.TextToWord(line, False, "Times New Roman", 10, 0, Word_OCX.ParagraphAlignType.wdoAlignParagraphLeft, Word_OCX.ColorType.wdoColorBlack, False, False, Word_OCX.AnimationType.wdoAnimationNone, False, False, False, False, Word_OCX.InsertionPointType.wdoEndofDoc)
                     End If
                 End If

@@ -52,6 +52,30 @@ Public Class ExportTests
         exportAndCheckWord(form)
     End Sub
 
+    ''' <summary>
+    ''' Ratings that stand alone reach the AFS report: the shift's control over the work with no
+    ''' body region rated, and a one-hand pushing force with no two-hand force.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportToWordAFSHasRatingsThatStandAlone()
+        Dim form = Ui.start()
+        form.menuAFS.PerformClick()
+        Dim info As SituationAndFilmInfo = SituationsAndInfoManager.getInstance.getInfo
+        For i As Integer = 0 To 7
+            info.setAfsAnswer(i, 0)
+        Next
+        info.setAfsAnswer(8, 2)
+        Dim expertData = CType(SituationManager.getInstance.getSituation, PhysicalSituation).getExpertData
+        expertData.setAfsAnswer(4, 0)
+        expertData.setAfsAnswer(5, 0)
+        expertData.setAfsAnswer(28, 2)
+        Ui.click(form.toolbarUp, 5)
+        form.Close()
+        Dim plain As String = Text.RegularExpressions.Regex.Replace(File.ReadAllText(OcxStandIns.WordOcx.File), "\\u(\d+)\?", Function(m) ChrW(m.Groups(1).Value))
+        Assert.Contains("Rött: Arbetet är helt styrt av annat eller andra.", plain)
+        Assert.Contains("Rött: Kraften vid igångsättandet är >200 N vid enhandshantering.", plain)
+    End Sub
+
     ''' <summary>The .vid files chosen together give one row per situation under the header row.</summary>
     <Fact>
     Public Sub ExportToExcel()

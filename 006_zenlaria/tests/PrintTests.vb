@@ -116,6 +116,18 @@ Public Class PrintTests
         Assert.Contains("För hög", text)
     End Sub
 
+    <Fact>
+    Public Sub aOneHandForceAloneIsPrinted()
+        Dim form = start(2)
+        Dim expertData = CType(SituationManager.getInstance.getSituation, PhysicalSituation).getExpertData
+        expertData.setAfsAnswer(4, 0)
+        expertData.setAfsAnswer(5, 0)
+        expertData.setAfsAnswer(28, 2)
+        Dim text As String = printed(Sub() form.menuPrintSituation.PerformClick())
+        form.Close()
+        Assert.Contains("Kraften vid igångsättandet är >200 N vid enhandshantering.", text)
+    End Sub
+
     ''' <summary>A comment and a background each with a run of characters longer than a printed row.</summary>
     <Fact>
     Public Sub longUnbrokenTextIsPrintedInRows()
